@@ -18,7 +18,10 @@ Public Class ctlUctTherm
     End Sub
 
     Private Sub SetVal()
-
+        ' The level's top edge moves down the tube from MaxValue (top) to MinValue (bottom).
+        Dim fShare As Single = 0
+        If fMax <> fMin Then fShare = (fMax - Math.Min(fMax, Math.Max(fMin, fVal))) / (fMax - fMin)
+        pnlVal.Top = CInt(fShare * pnlTherm.ClientSize.Height)
     End Sub
 
 
