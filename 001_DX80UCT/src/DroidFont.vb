@@ -10,7 +10,7 @@ Module DroidFont
     ''' <summary>
     ''' Gets the Droid Sans font.
     ''' </summary>
-    Public ReadOnly Property GetInstance(ByVal Size As Single, ByVal style As System.Drawing.FontStyle) As Font
+    Public ReadOnly Property GetInstance(Optional ByVal Size As Single = 11, Optional ByVal style As System.Drawing.FontStyle = FontStyle.Regular) As Font
         Get
             ' Loaded once on first use; every call returns a new Font that the caller owns and
             ' should dispose.
@@ -18,7 +18,15 @@ Module DroidFont
                 DroidFont.LoadFont()
             End If
 
-            Return New Font(_pfc.Families(0), Size, style)
+            Dim fnt As New Font(_pfc.Families(0), Size, style)
+            Try
+                Dim iHeight As Integer = fnt.Height
+            Catch ex As Exception
+                ' Mono's libgdiplus cannot measure a font loaded from memory, so the installed
+                ' family of the same name is used there.
+                fnt = New Font(_pfc.Families(0).Name, Size, style)
+            End Try
+            Return fnt
         End Get
     End Property
 
