@@ -57,11 +57,11 @@ Partial Public Class PgIOMapping
             If curstr = "00" Then Continue For  'Skip empty fields
             For dest_index = counter + 1 To 7
                 If curstr = multiple_link_list(dest_index) Then
-                    ' The key is read back as one digit of device index and one digit of I/O
-                    ' index. For example, "23" shows as Device 1, I/O 11.
+                    ' The key is read back as the device index and its last digit, the I/O
+                    ' index. For example, "103" shows as Device 9, I/O 11.
                     frmMain.CommsErr("You have two or more Source I/O points mapped to a single Destination I/O point: " & _
-                        "Device" & Str(CInt(curstr.Substring(0, 1)) - 1) & " I/O " & _
-                        Str(CInt(curstr.Substring(1, 1)) + 8), "DX80 UCT ERROR")
+                        "Device" & Str(CInt(curstr.Substring(0, curstr.Length - 1)) - 1) & " I/O " & _
+                        Str(CInt(curstr.Substring(curstr.Length - 1)) + 8), "DX80 UCT ERROR")
                     frmMain.showError()
                     frmMain.isCommunicating = False
                     Exit Sub

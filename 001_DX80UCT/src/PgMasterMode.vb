@@ -733,7 +733,9 @@ Public Class PgMasterMode
     Private Sub ProcessMasterTableErrorCode(pCmd As IModbusCommand_ErrorResponse)
 
         Try
-            Debug.Print("Error Code Received : " & pCmd.ErrorCode.ToString & " : " & pCmd.ExceptionCode.ToString)
+            Dim sMsg As String = "Error Code Received : " & pCmd.ErrorCode.ToString & " : " & pCmd.ExceptionCode.ToString
+            Debug.Print(sMsg)
+            glstMsgs.Add(Now.ToString & " : " & sMsg)
 
             If My.Settings.ShowErrorCodes = True Then
                 ShowDbgFormWithDelay() 'Changed from ShowDbgForm because of too many messages when refreshing input table in radio mode

@@ -637,8 +637,9 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub frmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Ends the process at once, so closing this form, including the Me.Close after an update
-        ' prompt, exits the whole application.
+        ' Saves the user settings, then ends the process at once, so closing this form, including
+        ' the Me.Close after an update prompt, exits the whole application.
+        My.Settings.Save()
         Environment.Exit(Environment.ExitCode)
     End Sub
 
@@ -1251,7 +1252,8 @@ Partial Public Class frmMain
             Me.Cursor = System.Windows.Forms.Cursors.Default
             MsgBox(String.Format("The application has encountered an error, and must close.{0}{0}We apologize for any inconvenience this may have caused.", vbCrLf))
         Finally
-            Environment.Exit(Environment.ExitCode)
+            My.Settings.Save()
+        Environment.Exit(Environment.ExitCode)
         End Try
 
     End Sub
@@ -1442,7 +1444,7 @@ Partial Public Class frmMain
             Dim versionSettings As New XmlReaderSettings
             ' DTDs in the downloaded file are refused.
             versionSettings.DtdProcessing = DtdProcessing.Prohibit
-            Using versionReader As XmlReader = XmlReader.Create("http://www.uct-updates.example/software_version/uct.xml", versionSettings)
+            Using versionReader As XmlReader = XmlReader.Create(My.Settings.UpdateVersionUrl, versionSettings)
                 xmlUctVersionUrl.Load(versionReader)
             End Using
 
@@ -1460,7 +1462,7 @@ Partial Public Class frmMain
             currentVersion(1) = currentVersion(1).PadLeft(3, "0")
             currentVersion(2) = currentVersion(2).PadLeft(3, "0")
 
-            If (Int(serverVersion(0) & serverVersion(1) & serverVersion(2)) > Int(currentVersion(0) & currentVersion(1) & currentVersion(2))) Then
+            If (Int(serverVersion(0) & serverVersion(1) & serverVersion(2)) > Int(currentVersion(0) & currentVersion(1) & currentVersion(2))) AndAlso Not My.Settings.dontShowUpdates Then
                 updateForm.showAgain = My.Settings.dontShowUpdates 'need to set this here first as if show again is set to false it will crash the interface
 
                 If updateForm.ShowDialog() = DialogResult.OK Then

@@ -148,6 +148,15 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.uct-updates.example/software_version/uct.xml")>  _
+        Public ReadOnly Property UpdateVersionUrl() As String
+            Get
+                Return CType(Me("UpdateVersionUrl"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("64")>  _
         Public ReadOnly Property BuildVersion() As String
             Get
