@@ -1,0 +1,141 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+Imports DX80_UCT
+
+''' <summary>
+''' The program as a user runs it: the gateway stand-in on /dev/ttyACM0 (stubs/gateway/start) and
+''' the real frmMain, its My.Forms default instance, on one UI thread that every test uses.
+''' </summary>
+Public Class ProgramFixture
+    Implements IDisposable
+
+    Public Shared ReadOnly Root As String = FindRoot()
+    Public ReadOnly UserData As String = Path.Combine(Path.GetTempPath(), "dx80-tests-" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly gateway As Process
+    Private host As Form
+    Private ReadOnly ready As New ManualResetEventSlim
+    Public Main As frmMain
+
+    Private Shared Function FindRoot() As String
+        Dim d = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not File.Exists(Path.Combine(d.FullName, "DX80UCT.slnx"))
+            d = d.Parent
+        End While
+        Return d.FullName
+    End Function
+
+    Public Sub New()
+        Directory.CreateDirectory(UserData)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", UserData)
+        gateway = StartGateway()
+        Dim t As New Thread(Sub()
+                                host = New Form()
+                                Dim h = host.Handle
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        ready.Wait()
+        Run(Sub()
+                Main = Global.DX80_UCT.My.MyProject.Forms.frmMain
+                Main.Show()
+            End Sub)
+        Pump(2000)
+    End Sub
+
+    Public Shared Function StartGateway() As Process
+        If File.Exists("/dev/ttyACM0") Then File.Delete("/dev/ttyACM0")
+        Dim p = Process.Start(New ProcessStartInfo("bash", Path.Combine(Root, "stubs", "gateway", "start")) With {.UseShellExecute = False})
+        Dim until = DateTime.Now.AddSeconds(120)
+        While Not File.Exists("/dev/ttyACM0") AndAlso DateTime.Now < until
+            Thread.Sleep(200)
+        End While
+        Thread.Sleep(1500)
+        Return p
+    End Function
+
+    ''' <summary>Runs on the UI thread and waits for it.</summary>
+    Public Sub Run(a As Action)
+        host.Invoke(a)
+    End Sub
+
+    Public Function Run(Of T)(f As Func(Of T)) As T
+        Return CType(host.Invoke(f), T)
+    End Function
+
+    ''' <summary>Starts on the UI thread without waiting, for actions that open a modal dialog.</summary>
+    Public Sub Post(a As Action)
+        host.BeginInvoke(a)
+    End Sub
+
+    ''' <summary>Lets the UI thread run for a while.</summary>
+    Public Sub Pump(ms As Integer)
+        Thread.Sleep(ms)
+        Run(Sub() Application.DoEvents())
+    End Sub
+
+    ''' <summary>Waits until an open form of type T shows, then runs act on it on the UI thread.</summary>
+    Public Function OnDialog(Of T As Form)(act As Action(Of T), Optional seconds As Integer = 30) As Boolean
+        Dim until = DateTime.Now.AddSeconds(seconds)
+        While DateTime.Now < until
+            Dim f = Run(Function() Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible))
+            If f IsNot Nothing Then
+                Run(Sub() act(f))
+                Return True
+            End If
+            Thread.Sleep(100)
+        End While
+        Return False
+    End Function
+
+    ''' <summary>Waits until cond holds on the UI thread.</summary>
+    Public Function WaitFor(cond As Func(Of Boolean), Optional seconds As Integer = 60) As Boolean
+        Dim until = DateTime.Now.AddSeconds(seconds)
+        While DateTime.Now < until
+            If Run(cond) Then Return True
+            Thread.Sleep(100)
+        End While
+        Return False
+    End Function
+
+    ''' <summary>Clicks a control as the user does: a HighlightButton through its label.</summary>
+    Public Shared Sub Click(c As Control)
+        If TypeOf c Is HighlightButton Then c = CType(c, HighlightButton).lblText
+        If TypeOf c Is Button Then
+            CType(c, Button).PerformClick()
+        Else
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+        End If
+    End Sub
+
+    Public Shared Function Find(parent As Control, name As String) As Control
+        Return parent.Controls.Find(name, True).FirstOrDefault()
+    End Function
+
+    Public Shared Function CallPrivate(target As Object, name As String, ParamArray args As Object()) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+    ''' <summary>The visible page of frmMain's page table.</summary>
+    Public Function ShowPage(index As Integer) As Control
+        Return Run(Function()
+                       Click(Main.subMenuTbl.GetControlFromPosition(0, index))
+                       Return Main.controlTbl.Controls(index)
+                   End Function)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            If Not gateway.HasExited Then Process.Start("kill", "-TERM " & gateway.Id).WaitForExit()
+        Catch
+        End Try
+    End Sub
+End Class
+
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of ProgramFixture)
+End Class
