@@ -122,6 +122,7 @@ Public Class ProgramFixture
     ''' <summary>The visible page of frmMain's page table.</summary>
     Public Function ShowPage(index As Integer) As Control
         Return Run(Function()
+                       If Main.pnlErr.Visible Then Click(Main.btnErr)
                        Click(Main.subMenuTbl.GetControlFromPosition(0, index))
                        Return Main.controlTbl.Controls(index)
                    End Function)

@@ -1,0 +1,113 @@
+Imports System.IO
+Imports DX80_UCT
+
+' Jobs 3, 4 and 25: the settings page and the help page, against the gateway stand-in.
+<Collection("Program")>
+Public Class SettingsTests
+    Private ReadOnly P As ProgramFixture
+
+    Public Sub New(fixture As ProgramFixture)
+        P = fixture
+    End Sub
+
+    Private Function Page() As PgSettings
+        Return CType(P.ShowPage(5), PgSettings)
+    End Function
+
+    ''' <summary>Clicks a page button, answers the warning dialog if one opens, and waits for the page.</summary>
+    Friend Shared Sub ClickAndAnswer(P As ProgramFixture, page As Control, button As Control, Optional ok As Boolean? = Nothing)
+        P.Post(Sub() ProgramFixture.Click(button))
+        If ok.HasValue Then
+            Assert.True(P.OnDialog(Of warning)(Sub(w) w.DialogResult = If(ok.Value, DialogResult.OK, DialogResult.Cancel)))
+        End If
+        Assert.True(P.WaitFor(Function() page.Enabled))
+        P.Pump(100)
+    End Sub
+
+    <Fact>
+    Public Sub Connect_and_disconnect_by_hand()
+        Dim s = Page()
+        P.Run(Sub()
+                  s.ComPortsBox.Text = "/dev/ttyACM0"
+                  s.BaudRateBox.SelectedItem = "19200"
+                  s.parity_box.SelectedIndex = 2
+              End Sub)
+        ClickAndAnswer(P, s, s.btnDisconnect)
+        Assert.Equal("Device Not Connected", P.Run(Function() P.Main.status_com_2.Text))
+        ClickAndAnswer(P, s, s.btnConnect)
+        Assert.Equal("Connected: /dev/ttyACM0@19200 bps", P.Run(Function() P.Main.status_com_2.Text))
+        Assert.False(P.Run(Function() s.ComPortsBox.Enabled))
+    End Sub
+
+    <Fact>
+    Public Sub Timeout_and_retry_boxes_feed_the_settings()
+        Dim s = Page()
+        P.Run(Sub()
+                  s.nudTimeout.Value = 1800
+                  s.nudRetries.Value = 6
+              End Sub)
+        Assert.Equal(1800, P.Run(Function() Global.DX80_UCT.My.MySettings.Default.mbTimeout))
+        Assert.Equal(6, P.Run(Function() Global.DX80_UCT.My.MySettings.Default.txrxRetryCount))
+        P.Run(Sub()
+                  s.nudTimeout.Value = 2000
+                  s.nudRetries.Value = 10
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Device_baud_and_parity_are_set_after_the_warning_and_read_back()
+        Dim s = Page()
+        P.Run(Sub()
+                  s.cbDevBaudRate.SelectedItem = "38400"
+                  s.cbDevParity.SelectedItem = "EVEN"
+              End Sub)
+        ClickAndAnswer(P, s, s.btnDevSetComms, False)
+        ClickAndAnswer(P, s, s.btnDevGetComms)
+        Assert.Equal("19200", P.Run(Function() CStr(s.cbDevBaudRate.SelectedItem)))
+        Assert.Equal("NONE", P.Run(Function() CStr(s.cbDevParity.SelectedItem)))
+        P.Run(Sub()
+                  s.cbDevBaudRate.SelectedItem = "38400"
+                  s.cbDevParity.SelectedItem = "EVEN"
+              End Sub)
+        ClickAndAnswer(P, s, s.btnDevSetComms, True)
+        P.Run(Sub()
+                  s.cbDevBaudRate.SelectedIndex = -1
+                  s.cbDevParity.SelectedIndex = -1
+              End Sub)
+        ClickAndAnswer(P, s, s.btnDevGetComms)
+        Assert.Equal("38400", P.Run(Function() CStr(s.cbDevBaudRate.SelectedItem)))
+        Assert.Equal("EVEN", P.Run(Function() CStr(s.cbDevParity.SelectedItem)))
+        P.Run(Sub()
+                  s.cbDevBaudRate.SelectedItem = "19200"
+                  s.cbDevParity.SelectedItem = "NONE"
+              End Sub)
+        ClickAndAnswer(P, s, s.btnDevSetComms, True)
+    End Sub
+
+    <Fact>
+    Public Sub Device_slave_ID_is_set_after_the_warning()
+        Dim s = Page()
+        P.Run(Sub() s.nudDevSlaveAddr.Value = 7)
+        ClickAndAnswer(P, s, s.btnSetDevSlaveID, True)
+        ' the device now answers only to 7
+        P.Run(Sub() s.DX80_SLAVE_ID.Value = 7)
+        ClickAndAnswer(P, s, s.btnDevGetComms)
+        Assert.Equal("19200", P.Run(Function() CStr(s.cbDevBaudRate.SelectedItem)))
+        P.Run(Sub() s.nudDevSlaveAddr.Value = 1)
+        ClickAndAnswer(P, s, s.btnSetDevSlaveID, True)
+        P.Run(Sub() s.DX80_SLAVE_ID.Value = 1)
+    End Sub
+
+    <Fact>
+    Public Sub Help_page_writes_each_document_to_a_temporary_file_and_opens_it()
+        Dim h = CType(P.ShowPage(6), PgHelp)
+        For Each pair In {Tuple.Create(CType(h.btnHelp, Control), "DX80_UCT_Help.pdf", Global.DX80_UCT.My.Resources.Resources._140628_HelpFile),
+                          Tuple.Create(CType(h.btnUserConfigHelp, Control), "DX80_UCT_User_Configuration_Help.pdf", Global.DX80_UCT.My.Resources.Resources._140628UserConfigHelpFile)}
+            Dim file = Path.Combine(Path.GetTempPath(), pair.Item2)
+            IO.File.Delete(file)
+            P.Run(Sub() ProgramFixture.Click(pair.Item1))
+            Assert.Equal(pair.Item3, IO.File.ReadAllBytes(file))
+            P.Run(Sub() If P.Main.pnlErr.Visible Then ProgramFixture.Click(P.Main.btnErr))
+        Next
+    End Sub
+End Class
