@@ -128,6 +128,21 @@ Public Class ProgramFixture
                    End Function)
     End Function
 
+    ''' <summary>Sends a frame (without its CRC) through the program's own port and returns the reply.</summary>
+    Public Function Send(hex As String) As DX80_UCT.Message
+        Return Run(Function() Main.txrx(Main.appendCRC(hex), 10))
+    End Function
+
+    Public Sub WriteRegister(address As Integer, value As Integer)
+        Assert.True(Send("0106" & address.ToString("X4") & value.ToString("X4")).isValid)
+    End Sub
+
+    Public Function ReadRegister(address As Integer) As Integer
+        Dim m = Send("0103" & address.ToString("X4") & "0001")
+        Assert.True(m.isValid)
+        Return Convert.ToInt32(m.rxMessage.Substring(6, 4), 16)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
             If Not gateway.HasExited Then Process.Start("kill", "-TERM " & gateway.Id).WaitForExit()

@@ -385,7 +385,7 @@ Namespace libSXI.SXI.DX80
 
         Friend Shared ReadOnly Property ProgramDirectory As String
             Get
-                Return Application.StartupPath
+                Return AppDomain.CurrentDomain.BaseDirectory
             End Get
         End Property
 
