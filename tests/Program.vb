@@ -46,9 +46,34 @@ Public Class ProgramFixture
         Pump(2000)
     End Sub
 
+    ''' <summary>The frames the stand-in has received (hex, without their CRC).</summary>
+    Public Shared ReadOnly Received As New List(Of String)
+
+    Public Shared Function ReceivedSince(count As Integer) As List(Of String)
+        SyncLock Received
+            Return Received.Skip(count).ToList()
+        End SyncLock
+    End Function
+
+    Public Shared Function ReceivedCount() As Integer
+        SyncLock Received
+            Return Received.Count
+        End SyncLock
+    End Function
+
     Public Shared Function StartGateway() As Process
         If File.Exists("/dev/ttyACM0") Then File.Delete("/dev/ttyACM0")
-        Dim p = Process.Start(New ProcessStartInfo("bash", Path.Combine(Root, "stubs", "gateway", "start")) With {.UseShellExecute = False})
+        Dim p As New Process With {.StartInfo = New ProcessStartInfo("bash", Path.Combine(Root, "stubs", "gateway", "start")) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}}
+        AddHandler p.OutputDataReceived, Sub(s, e)
+                                             If e.Data IsNot Nothing AndAlso e.Data.StartsWith("< ") Then
+                                                 SyncLock Received
+                                                     Received.Add(e.Data.Substring(2))
+                                                 End SyncLock
+                                             End If
+                                         End Sub
+        p.Start()
+        p.BeginOutputReadLine()
         Dim until = DateTime.Now.AddSeconds(120)
         While Not File.Exists("/dev/ttyACM0") AndAlso DateTime.Now < until
             Thread.Sleep(200)
@@ -78,10 +103,10 @@ Public Class ProgramFixture
     End Sub
 
     ''' <summary>Waits until an open form of type T shows, then runs act on it on the UI thread.</summary>
-    Public Function OnDialog(Of T As Form)(act As Action(Of T), Optional seconds As Integer = 30) As Boolean
+    Public Function OnDialog(Of T As Form)(act As Action(Of T), Optional seconds As Integer = 30, Optional typeName As String = Nothing) As Boolean
         Dim until = DateTime.Now.AddSeconds(seconds)
         While DateTime.Now < until
-            Dim f = Run(Function() Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible))
+            Dim f = Run(Function() Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso (typeName Is Nothing OrElse x.GetType().Name = typeName)))
             If f IsNot Nothing Then
                 Run(Sub() act(f))
                 Return True
@@ -89,6 +114,17 @@ Public Class ProgramFixture
             Thread.Sleep(100)
         End While
         Return False
+    End Function
+
+    ''' <summary>Answers a message box (MsgBox) and returns its text.</summary>
+    Public Function OnMessageBox(result As DialogResult, Optional seconds As Integer = 30) As String
+        Dim text As String = Nothing
+        Dim found = OnDialog(Of Form)(Sub(f)
+                                          text = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                                          f.DialogResult = result
+                                      End Sub, seconds, "MessageBoxForm")
+        Assert.True(found, "no message box")
+        Return text
     End Function
 
     ''' <summary>Waits until cond holds on the UI thread.</summary>

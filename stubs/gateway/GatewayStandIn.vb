@@ -32,6 +32,7 @@ Public Module GatewayStandIn
                 buf.AddRange(chunk.Take(n))
                 Dim frame = TakeFrame(buf)
                 While frame IsNot Nothing
+                    Console.WriteLine("< " & BitConverter.ToString(frame).Replace("-", ""))
                     Dim reply = Answer(frame)
                     If reply IsNot Nothing Then
                         Dim bytes = WithCrc(reply)
