@@ -106,7 +106,7 @@ Public Class ProgramFixture
     Public Function OnDialog(Of T As Form)(act As Action(Of T), Optional seconds As Integer = 30, Optional typeName As String = Nothing) As Boolean
         Dim until = DateTime.Now.AddSeconds(seconds)
         While DateTime.Now < until
-            Dim f = Run(Function() Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso (typeName Is Nothing OrElse x.GetType().Name = typeName)))
+            Dim f = Run(Function() Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso x.DialogResult = DialogResult.None AndAlso (typeName Is Nothing OrElse x.GetType().Name = typeName)))
             If f IsNot Nothing Then
                 Run(Sub() act(f))
                 Return True
@@ -178,6 +178,26 @@ Public Class ProgramFixture
         Assert.True(m.isValid)
         Return Convert.ToInt32(m.rxMessage.Substring(6, 4), 16)
     End Function
+
+    ''' <summary>Shows a page of device config (1) or system parameters (3) through its own sub-menu.</summary>
+    Public Function ShowSubPage(menuPage As Integer, index As Integer) As Control
+        Dim menu = ShowPage(menuPage)
+        Return Run(Function()
+                       Dim tbl = CType(Find(menu, "rwMapsMenuTbl"), TableLayoutPanel)
+                       Click(tbl.GetControlFromPosition(index, 0))
+                       Return Find(menu, "rwTable").Controls(index)
+                   End Function)
+    End Function
+
+    ''' <summary>Clicks a page button, answers the warning dialog if one opens, and waits for the page.</summary>
+    Public Sub ClickAndAnswer(page As Control, button As Control, Optional ok As Boolean? = Nothing)
+        Post(Sub() Click(button))
+        If ok.HasValue Then
+            Assert.True(OnDialog(Of warning)(Sub(w) w.DialogResult = If(ok.Value, DialogResult.OK, DialogResult.Cancel)))
+        End If
+        Assert.True(WaitFor(Function() page.Enabled))
+        Pump(100)
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Try

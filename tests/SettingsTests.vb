@@ -14,16 +14,6 @@ Public Class SettingsTests
         Return CType(P.ShowPage(5), PgSettings)
     End Function
 
-    ''' <summary>Clicks a page button, answers the warning dialog if one opens, and waits for the page.</summary>
-    Friend Shared Sub ClickAndAnswer(P As ProgramFixture, page As Control, button As Control, Optional ok As Boolean? = Nothing)
-        P.Post(Sub() ProgramFixture.Click(button))
-        If ok.HasValue Then
-            Assert.True(P.OnDialog(Of warning)(Sub(w) w.DialogResult = If(ok.Value, DialogResult.OK, DialogResult.Cancel)))
-        End If
-        Assert.True(P.WaitFor(Function() page.Enabled))
-        P.Pump(100)
-    End Sub
-
     <Fact>
     Public Sub Connect_and_disconnect_by_hand()
         Dim s = Page()
@@ -32,9 +22,9 @@ Public Class SettingsTests
                   s.BaudRateBox.SelectedItem = "19200"
                   s.parity_box.SelectedIndex = 2
               End Sub)
-        ClickAndAnswer(P, s, s.btnDisconnect)
+        P.ClickAndAnswer(s, s.btnDisconnect)
         Assert.Equal("Device Not Connected", P.Run(Function() P.Main.status_com_2.Text))
-        ClickAndAnswer(P, s, s.btnConnect)
+        P.ClickAndAnswer(s, s.btnConnect)
         Assert.Equal("Connected: /dev/ttyACM0@19200 bps", P.Run(Function() P.Main.status_com_2.Text))
         Assert.False(P.Run(Function() s.ComPortsBox.Enabled))
     End Sub
@@ -61,40 +51,40 @@ Public Class SettingsTests
                   s.cbDevBaudRate.SelectedItem = "38400"
                   s.cbDevParity.SelectedItem = "EVEN"
               End Sub)
-        ClickAndAnswer(P, s, s.btnDevSetComms, False)
-        ClickAndAnswer(P, s, s.btnDevGetComms)
+        P.ClickAndAnswer(s, s.btnDevSetComms, False)
+        P.ClickAndAnswer(s, s.btnDevGetComms)
         Assert.Equal("19200", P.Run(Function() CStr(s.cbDevBaudRate.SelectedItem)))
         Assert.Equal("NONE", P.Run(Function() CStr(s.cbDevParity.SelectedItem)))
         P.Run(Sub()
                   s.cbDevBaudRate.SelectedItem = "38400"
                   s.cbDevParity.SelectedItem = "EVEN"
               End Sub)
-        ClickAndAnswer(P, s, s.btnDevSetComms, True)
+        P.ClickAndAnswer(s, s.btnDevSetComms, True)
         P.Run(Sub()
                   s.cbDevBaudRate.SelectedIndex = -1
                   s.cbDevParity.SelectedIndex = -1
               End Sub)
-        ClickAndAnswer(P, s, s.btnDevGetComms)
+        P.ClickAndAnswer(s, s.btnDevGetComms)
         Assert.Equal("38400", P.Run(Function() CStr(s.cbDevBaudRate.SelectedItem)))
         Assert.Equal("EVEN", P.Run(Function() CStr(s.cbDevParity.SelectedItem)))
         P.Run(Sub()
                   s.cbDevBaudRate.SelectedItem = "19200"
                   s.cbDevParity.SelectedItem = "NONE"
               End Sub)
-        ClickAndAnswer(P, s, s.btnDevSetComms, True)
+        P.ClickAndAnswer(s, s.btnDevSetComms, True)
     End Sub
 
     <Fact>
     Public Sub Device_slave_ID_is_set_after_the_warning()
         Dim s = Page()
         P.Run(Sub() s.nudDevSlaveAddr.Value = 7)
-        ClickAndAnswer(P, s, s.btnSetDevSlaveID, True)
+        P.ClickAndAnswer(s, s.btnSetDevSlaveID, True)
         ' the device now answers only to 7
         P.Run(Sub() s.DX80_SLAVE_ID.Value = 7)
-        ClickAndAnswer(P, s, s.btnDevGetComms)
+        P.ClickAndAnswer(s, s.btnDevGetComms)
         Assert.Equal("19200", P.Run(Function() CStr(s.cbDevBaudRate.SelectedItem)))
         P.Run(Sub() s.nudDevSlaveAddr.Value = 1)
-        ClickAndAnswer(P, s, s.btnSetDevSlaveID, True)
+        P.ClickAndAnswer(s, s.btnSetDevSlaveID, True)
         P.Run(Sub() s.DX80_SLAVE_ID.Value = 1)
     End Sub
 
