@@ -54,4 +54,66 @@ Public Class DeviceConfigTests
         Assert.InRange(pct.Sum(), 90, 100)
         Assert.True(pct(0) > pct(3))
     End Sub
+
+    <Fact>
+    Public Sub Parameters_of_both_range_kinds_are_sent_and_read_back()
+        Dim pg = CType(P.ShowSubPage(1, 0), PgDeviceParameters)
+        P.Run(Sub()
+                  pg.ecm_dev_box.SelectedIndex = 1
+                  pg.ecm_io_num_box.SelectedIndex = 6
+                  pg.ecm_param_box.SelectedIndex = 0
+                  pg.ecm_val_box.Value = 42
+              End Sub)
+        P.ClickAndAnswer(pg, pg.btnECMSend)
+        Assert.Contains("0106001F002A", ProgramFixture.Received)
+        Assert.Contains("0106001E8901", ProgramFixture.Received)
+        P.Run(Sub() pg.ecm_val_box.Value = 0)
+        P.ClickAndAnswer(pg, pg.btnECMGet)
+        Assert.Equal(42D, P.Run(Function() pg.ecm_val_box.Value))
+        P.Run(Sub()
+                  pg.ecm_param_box.SelectedIndex = 1
+                  pg.ecm_val_pull_down.SelectedIndex = 2
+              End Sub)
+        P.ClickAndAnswer(pg, pg.btnECMSend)
+        P.Run(Sub() pg.ecm_val_pull_down.SelectedIndex = 0)
+        P.ClickAndAnswer(pg, pg.btnECMGet)
+        Assert.Equal("High", P.Run(Function() pg.ecm_val_pull_down.Text))
+        ' the number stored for the other parameter is untouched
+        P.Run(Sub() pg.ecm_param_box.SelectedIndex = 0)
+        P.ClickAndAnswer(pg, pg.btnECMGet)
+        Assert.Equal(42D, P.Run(Function() pg.ecm_val_box.Value))
+    End Sub
+
+    <Fact>
+    Public Sub Factory_information_and_default_output_conditions()
+        Dim pg = CType(P.ShowSubPage(1, 1), PgDeviceInformation)
+        P.Run(Sub() pg.cbDevBox.SelectedIndex = 0)
+        P.ClickAndAnswer(pg, pg.btnFactoryInfo)
+        Assert.Equal({"DX80G2", "101234", "140628", "20.100 PN:RF1234"},
+                     P.Run(Function() {pg.model_num_box.Text, pg.sn_box.Text, pg.prod_date_box.Text, pg.rf_ver_box.Text}))
+        P.Run(Sub() pg.cbDevBox.SelectedIndex = 1)
+        P.ClickAndAnswer(pg, pg.btnFactoryInfo)
+        Assert.Equal({"DX80N2", "201111"}, P.Run(Function() {pg.model_num_box.Text, pg.sn_box.Text}))
+
+        P.Run(Sub() pg.cbDOC.SelectedIndex = 1)
+        P.ClickAndAnswer(pg, pg.btnDocGet)
+        Assert.True(P.Run(Function() pg.cbOutOfSync.Checked AndAlso Not pg.cbPowerUp.Checked))
+        P.Run(Sub()
+                  pg.cbOutOfSync.Checked = False
+                  pg.cbPowerUp.Checked = True
+                  pg.cbGWLink.Checked = True
+                  pg.cbHostFail.Checked = True
+                  pg.cbModbusTO.SelectedIndex = 5
+              End Sub)
+        P.ClickAndAnswer(pg, pg.btnDocSend)
+        Assert.Contains("014101030011" & "0A19", ProgramFixture.Received)
+        P.Run(Sub()
+                  pg.cbPowerUp.Checked = False
+                  pg.cbGWLink.Checked = False
+                  pg.cbHostFail.Checked = False
+                  pg.cbModbusTO.SelectedIndex = 0
+              End Sub)
+        P.ClickAndAnswer(pg, pg.btnDocGet)
+        Assert.Equal({True, False, True, True, 5}, P.Run(Function() New Object() {pg.cbPowerUp.Checked, pg.cbOutOfSync.Checked, pg.cbGWLink.Checked, pg.cbHostFail.Checked, pg.cbModbusTO.SelectedIndex}))
+    End Sub
 End Class
