@@ -40,7 +40,7 @@ Public Class DeviceConfigTests
                   pg.tlvNetwork.Items(0).Selected = True
                   pg.GetSignalQualityToolStripMenuItem.PerformClick()
               End Sub)
-        Assert.Contains("Site Survey cannot be done on a Gateway", P.Run(Function() P.Main.lblCommsErr.Text))
+        Assert.Contains("Site Survey cannot be done on a Gateway", P.Run(Function() P.Main.lblCommsErr.Text.Replace(vbCrLf, "")))
         P.Run(Sub()
                   ProgramFixture.Click(P.Main.btnErr)
                   pg.tlvNetwork.Items(0).Selected = False
@@ -115,5 +115,76 @@ Public Class DeviceConfigTests
               End Sub)
         P.ClickAndAnswer(pg, pg.btnDocGet)
         Assert.Equal({True, False, True, True, 5}, P.Run(Function() New Object() {pg.cbPowerUp.Checked, pg.cbOutOfSync.Checked, pg.cbGWLink.Checked, pg.cbHostFail.Checked, pg.cbModbusTO.SelectedIndex}))
+    End Sub
+
+    Private Function EEPROM(device As String, bank As String, address As String) As Integer
+        Dim m = P.Run(Function() P.Main.readDeviceEEPROM(P.Main.appendCRC("0142" & device & "04" & bank & address), 100))
+        Return Convert.ToInt32(m.rxMessage.Substring(14, 2), 16)
+    End Function
+
+    <Fact>
+    Public Sub Site_survey_updates_its_bars_from_the_node_until_stopped()
+        Dim pg = CType(P.ShowSubPage(1, 3), PgSiteSurvey)
+        Dim sent = ProgramFixture.ReceivedCount()
+        P.Run(Sub()
+                  pg.cbSiteSurveyDev.SelectedIndex = 1
+                  ProgramFixture.Click(pg.btnStartSiteSurvey)
+              End Sub)
+        Assert.True(P.WaitFor(Function() ProgramFixture.ReceivedSince(sent).Contains("0106000E2002")))
+        Dim first = P.Run(Function() pg.ss_green_label.Text)
+        Assert.True(P.WaitFor(Function() pg.ss_green_label.Text <> first))
+        Dim green = P.Run(Function() CInt(pg.ss_green_label.Text.Replace(" %", "")))
+        Assert.InRange(green, 40, 100)
+        P.Run(Sub() ProgramFixture.Click(pg.btnStartSiteSurvey))
+        Assert.True(P.WaitFor(Function() ProgramFixture.ReceivedSince(sent).Contains("0106000E2000")))
+        P.Pump(500)
+        Dim stopped = ProgramFixture.ReceivedCount()
+        P.Pump(1000)
+        Assert.Equal(stopped, ProgramFixture.ReceivedCount())
+        Assert.Equal("Start", P.Run(Function() pg.btnStartSiteSurvey.lblText.Text))
+    End Sub
+
+    <Fact>
+    Public Sub Configuration_files_are_saved_and_loaded_back_with_their_checks()
+        Dim pg = CType(P.ShowSubPage(1, 4), PgLoadSave)
+        Dim gwFile = IO.Path.Combine(P.UserData, "gateway.xml")
+        Dim nodeFile = IO.Path.Combine(P.UserData, "node.xml")
+        Dim pick = Sub(field As String, file As String) pg.GetType().GetField(field, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(pg, file)
+        P.Run(Sub()
+                  pg.dev_save_cb.SelectedIndex = 0
+                  pick("dev_save_filename", gwFile)
+              End Sub)
+        P.ClickAndAnswer(pg, pg.btnSave)
+        Dim doc = XDocument.Load(gwFile)
+        Assert.Equal("DX80G2", doc.Root.Element("model_number").Value)
+        Assert.Equal("GATEWAY", doc.Root.Element("device_type").Value)
+        Assert.Equal(392, doc.Root.Element("io_points").Elements.Count)
+        Assert.Equal(64, doc.Root.Element("master_maps").Elements.Count)
+        Dim pollBlock = doc.Descendants("block").First(Function(b) b.Element("address").Value = "1109")
+        Assert.Equal("0A", pollBlock.Element("value").Value)
+        pollBlock.Element("value").Value = "2A"
+        doc.Save(gwFile)
+        P.Run(Sub()
+                  pg.dev_load_cb.SelectedIndex = 0
+                  pick("dev_load_filename", gwFile)
+              End Sub)
+        P.ClickAndAnswer(pg, pg.btnLoad)
+        Assert.Equal(&H2A, EEPROM("64", "00", "1109"))
+
+        P.Run(Sub()
+                  pg.dev_save_cb.SelectedIndex = 1
+                  pick("dev_save_filename", nodeFile)
+              End Sub)
+        P.ClickAndAnswer(pg, pg.btnSave)
+        Assert.Equal("NODE", XDocument.Load(nodeFile).Root.Element("device_type").Value)
+        ' a node's file is refused for the gateway
+        P.Run(Sub() pick("dev_load_filename", nodeFile))
+        P.ClickAndAnswer(pg, pg.btnLoad)
+        Assert.Contains("not for a DX80 Gateway", P.Run(Function() P.Main.lblCommsErr.Text.Replace(vbCrLf, "")))
+        ' a node of another model asks first, and Cancel writes nothing
+        Dim sent = ProgramFixture.ReceivedCount()
+        P.Run(Sub() pg.dev_load_cb.SelectedIndex = 5)
+        P.ClickAndAnswer(pg, pg.btnLoad, False)
+        Assert.DoesNotContain(ProgramFixture.ReceivedSince(sent), Function(f) f.StartsWith("0141"))
     End Sub
 End Class

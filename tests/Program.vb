@@ -191,11 +191,12 @@ Public Class ProgramFixture
 
     ''' <summary>Clicks a page button, answers the warning dialog if one opens, and waits for the page.</summary>
     Public Sub ClickAndAnswer(page As Control, button As Control, Optional ok As Boolean? = Nothing)
+        Run(Sub() If Main.pnlErr.Visible Then Click(Main.btnErr))
         Post(Sub() Click(button))
         If ok.HasValue Then
             Assert.True(OnDialog(Of warning)(Sub(w) w.DialogResult = If(ok.Value, DialogResult.OK, DialogResult.Cancel)))
         End If
-        Assert.True(WaitFor(Function() page.Enabled))
+        Assert.True(WaitFor(Function() page.Enabled OrElse Main.pnlErr.Visible, 300), "still busy; open: " & String.Join(";", Run(Function() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.GetType().Name & ":" & f.Text).ToArray())) & " err: " & Run(Function() Main.lblCommsErr.Text) & " last: " & String.Join(",", ReceivedSince(Math.Max(0, ReceivedCount() - 3))))
         Pump(100)
     End Sub
 

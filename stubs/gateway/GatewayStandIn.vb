@@ -33,9 +33,15 @@ Public Module GatewayStandIn
                 Dim frame = TakeFrame(buf)
                 While frame IsNot Nothing
                     Console.WriteLine("< " & BitConverter.ToString(frame).Replace("-", ""))
-                    Dim reply = Answer(frame)
-                    If reply IsNot Nothing Then
-                        Dim bytes = WithCrc(reply)
+                    Dim answered As List(Of Byte)
+                    Try
+                        answered = Answer(frame)
+                    Catch ex As Exception
+                        ' a request it cannot take: a "server device failure" exception reply
+                        answered = Reply(frame(0), frame(1) Or &H80, 4)
+                    End Try
+                    If answered IsNot Nothing Then
+                        Dim bytes = WithCrc(answered)
                         port.Write(bytes, 0, bytes.Length)
                         port.Flush()
                     End If
@@ -98,10 +104,26 @@ Public Module GatewayStandIn
         Return b.ToArray
     End Function
 
+    ''' <summary>The length with CRC of a request of function fn, 0 when it is not known.</summary>
+    Private Function RequestLength(buf As List(Of Byte), s As Integer) As Integer
+        Select Case buf(s + 1)
+            Case &H3, &H6, &H64 : Return 8
+            Case &H10 : Return If(buf.Count > s + 6, 9 + buf(s + 6), Integer.MaxValue)
+            Case &H41 : Return 10
+            Case &H42 : Return 9
+            Case &H46, &H67, &H68 : Return 5
+            Case &H65 : Return 6
+            Case &H66 : Return 14
+            Case Else : Return 0
+        End Select
+    End Function
+
     ''' <summary>The first frame in the buffer whose CRC checks, with what came before it dropped.</summary>
     Private Function TakeFrame(buf As List(Of Byte)) As Byte()
         For s = 0 To buf.Count - 4
+            Dim known = RequestLength(buf, s)
             For e = s + 4 To buf.Count
+                If known > 0 AndAlso e - s <> known Then Continue For
                 Dim c = Crc(buf, s, e - s - 2)
                 If buf(e - 2) = (c And &HFF) AndAlso buf(e - 1) = (c >> 8) Then
                     Dim f = buf.Skip(s).Take(e - s - 2).ToArray
