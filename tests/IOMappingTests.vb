@@ -1,0 +1,80 @@
+Imports DX80_UCT
+
+' Job 16: I/O mapping reads a source device's rows, changes destinations and sends the links.
+<Collection("Program")>
+Public Class IOMappingTests
+    Private ReadOnly P As ProgramFixture
+
+    Public Sub New(fixture As ProgramFixture)
+        P = fixture
+    End Sub
+
+    Private Function Row(pg As PgIOMapping, i As Integer) As String
+        Return P.Run(Function() Dev(pg, i).Text & "/" & IO(pg, i).Text & "/" & CStr(ProgramFixture.Find(pg, "arrow_" & (i + 1)).Tag))
+    End Function
+
+    Private Shared Function Dev(pg As PgIOMapping, i As Integer) As ComboBox
+        Return CType(ProgramFixture.Find(pg, "dest_devnum_" & (i + 1)), ComboBox)
+    End Function
+
+    Private Shared Function IO(pg As PgIOMapping, i As Integer) As ComboBox
+        Return CType(ProgramFixture.Find(pg, "dest_io_" & (i + 1)), ComboBox)
+    End Function
+
+    Private Sub Choose(pg As PgIOMapping, device As Integer)
+        P.Run(Sub()
+                  If P.Main.pnlErr.Visible Then ProgramFixture.Click(P.Main.btnErr)
+                  pg.dev_num_box.SelectedIndex = device
+              End Sub)
+        Assert.True(P.WaitFor(Function() pg.dev_num_box.Enabled), P.Run(Function() P.Main.lblCommsErr.Text))
+    End Sub
+
+    Private Function Send(pg As PgIOMapping) As String
+        P.Run(Sub()
+                  If P.Main.pnlErr.Visible Then ProgramFixture.Click(P.Main.btnErr)
+                  ProgramFixture.Click(pg.btnSendIOLinking)
+              End Sub)
+        Return P.Run(Function() If(P.Main.pnlErr.Visible, P.Main.lblCommsErr.Text.Replace(vbCrLf, ""), ""))
+    End Function
+
+    <Fact>
+    Public Sub Rows_are_read_for_the_chosen_device_and_sent_links_are_kept()
+        Dim pg = CType(P.ShowPage(2), PgIOMapping)
+        ' Node 1 I/O 3 to Node 2 I/O 9, set in the device
+        Assert.True(P.Send("016401030209").isValid)
+        Choose(pg, 1)
+        Assert.StartsWith("Node 2/9/", Row(pg, 2))
+        Assert.Equal("No Link/--/gray", Row(pg, 0))
+        ' row 1 to Node 5 I/O 10; the destination is read when it changes
+        Dim sent = ProgramFixture.ReceivedCount()
+        P.Run(Sub()
+                  Dev(pg, 0).SelectedIndex = 6
+                  IO(pg, 0).SelectedIndex = 2
+              End Sub)
+        Assert.Contains("010300570001", ProgramFixture.ReceivedSince(sent))
+        Assert.Equal("", Send(pg))
+        Assert.Contains("016401010" & "50A", ProgramFixture.Received)
+        Choose(pg, 0)
+        Choose(pg, 1)
+        Assert.StartsWith("Node 5/10/", Row(pg, 0))
+        Assert.StartsWith("Node 2/9/", Row(pg, 2))
+        Assert.Equal("016501010" & "50A", P.Send("01650101").rxMessage.Substring(0, 12))
+    End Sub
+
+    <Fact>
+    Public Sub Send_refuses_without_a_device_and_with_two_rows_to_one_destination()
+        Dim pg = CType(P.ShowPage(2), PgIOMapping)
+        P.Run(Sub() pg.dev_num_box.SelectedIndex = -1)
+        Assert.Contains("You must first select a Device", Send(pg))
+        Choose(pg, 2)
+        Dim sent = ProgramFixture.ReceivedCount()
+        P.Run(Sub()
+                  For Each i In {3, 5}
+                      Dev(pg, i).SelectedIndex = 10
+                      IO(pg, i).SelectedIndex = 1
+                  Next
+              End Sub)
+        Assert.EndsWith("Device 9 I/O  9", Send(pg).TrimEnd())
+        Assert.DoesNotContain(ProgramFixture.ReceivedSince(sent), Function(f) f.StartsWith("0164"))
+    End Sub
+End Class
