@@ -35,4 +35,32 @@ Public Class StartupTests
         Assert.True(P.Run(Function() P.Main.Panel3.Enabled))
         Assert.False(P.Run(Function() P.Main.pnlErr.Visible))
     End Sub
+
+    <Fact>
+    Public Sub The_CRC_of_a_known_frame_and_tool_tip_wrapping()
+        Assert.Equal("313233343536373839374B", P.Main.appendCRC("313233343536373839"))
+        Assert.Equal("01030007000135CB", P.Main.appendCRC("010300070001"))
+        Dim words = String.Join(" ", Enumerable.Repeat("abcdefghi", 12))
+        Dim lines = P.Main.SplitToolTip(words).Split({vbCrLf}, StringSplitOptions.None)
+        Assert.Equal(2, lines.Length)
+        Assert.True(lines(0).Length > 50 AndAlso lines(0).Length <= 61)
+        ' a short tail joins the line before it
+        Assert.Single(P.Main.SplitToolTip(String.Join(" ", Enumerable.Repeat("abcdefghi", 6)) & " ab").Split({vbCrLf}, StringSplitOptions.None))
+    End Sub
+
+    <Fact>
+    Public Sub Txrx_sends_half_its_retry_count_to_a_device_that_does_not_answer()
+        Dim settings = Global.DX80_UCT.My.MySettings.Default
+        P.Run(Sub() settings.mbTimeout = 200)
+        Try
+            Dim sent = ProgramFixture.ReceivedCount()
+            Dim m = P.Run(Function() P.Main.txrx(P.Main.appendCRC("0903000F0001"), 6))
+            Assert.False(m.isValid)
+            P.Pump(300)
+            Assert.Equal(3, ProgramFixture.ReceivedSince(sent).Where(Function(f) f = "0903000F0001").Count())
+            Assert.True(P.Run(Function() P.Main.txrx(P.Main.appendCRC("0103000F0001"), 6).isValid))
+        Finally
+            P.Run(Sub() settings.mbTimeout = 2000)
+        End Try
+    End Sub
 End Class
