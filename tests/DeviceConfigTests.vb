@@ -161,15 +161,16 @@ Public Class DeviceConfigTests
         Assert.Equal(392, doc.Root.Element("io_points").Elements.Count)
         Assert.Equal(64, doc.Root.Element("master_maps").Elements.Count)
         Dim pollBlock = doc.Descendants("block").First(Function(b) b.Element("address").Value = "1109")
-        Assert.Equal("0A", pollBlock.Element("value").Value)
-        pollBlock.Element("value").Value = "2A"
+        Dim held = EEPROM("64", "00", "1109")
+        Assert.Equal(held.ToString("X2"), pollBlock.Element("value").Value)
+        pollBlock.Element("value").Value = (held Xor &H3F).ToString("X2")
         doc.Save(gwFile)
         P.Run(Sub()
                   pg.dev_load_cb.SelectedIndex = 0
                   pick("dev_load_filename", gwFile)
               End Sub)
         P.ClickAndAnswer(pg, pg.btnLoad)
-        Assert.Equal(&H2A, EEPROM("64", "00", "1109"))
+        Assert.Equal(held Xor &H3F, EEPROM("64", "00", "1109"))
 
         P.Run(Sub()
                   pg.dev_save_cb.SelectedIndex = 1

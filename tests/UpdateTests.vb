@@ -17,6 +17,7 @@ Public Class UpdateTests
     End Sub
 
     Private Sub Check()
+        Assert.True(P.WaitFor(Function() Not Application.OpenForms.OfType(Of frmUpdate).Any()), "a dialog is open: " & P.Run(Function() String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name))))
         P.Post(Sub() ProgramFixture.CallPrivate(P.Main, "Timer2_Tick", Nothing, EventArgs.Empty))
     End Sub
 
