@@ -1252,8 +1252,7 @@ Partial Public Class frmMain
             Me.Cursor = System.Windows.Forms.Cursors.Default
             MsgBox(String.Format("The application has encountered an error, and must close.{0}{0}We apologize for any inconvenience this may have caused.", vbCrLf))
         Finally
-            My.Settings.Save()
-        Environment.Exit(Environment.ExitCode)
+            Environment.Exit(Environment.ExitCode)
         End Try
 
     End Sub
