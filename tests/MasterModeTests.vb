@@ -101,7 +101,7 @@ Public Class MasterModeTests
         Assert.True(P.OnDialog(Of frmMsg)(Sub(m) m.DialogResult = DialogResult.OK))
         Dim entered As String = Nothing
         Assert.True(P.OnDialog(Of frmMsg)(Sub(m)
-                                              entered = m.lblMessage.Text
+                                              entered = m.Label1.Text
                                               m.DialogResult = DialogResult.OK
                                           End Sub))
         Assert.Equal("The gateway has entered slave mode.", entered)
