@@ -59,21 +59,5 @@ Public Class UpdateTests
                   Global.DX80_UCT.My.MySettings.Default.dontShowUpdates = False
                   Global.DX80_UCT.My.MySettings.Default.Save()
               End Sub)
-    End Sub))
-        Assert.True(P.WaitFor(Function() Not Application.OpenForms.OfType(Of frmUpdate).Any()))
-        ' closing the main window saves the user settings; the next start reads them from this file
-        Assert.True(P.WaitFor(Function() Global.DX80_UCT.My.MySettings.Default.dontShowUpdates, 10))
-        Dim saved = DateTime.Now.AddSeconds(-1)
-        P.Run(Sub() Global.DX80_UCT.My.MySettings.Default.Save())
-        Dim file = Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories).
-            Where(Function(f) IO.File.GetLastWriteTime(f) >= saved AndAlso IO.File.ReadAllText(f).Contains("DX80_UCT.My.MySettings")).Single()
-        Dim stored = XDocument.Load(file).Descendants("setting").Single(Function(e) e.Attribute("name").Value = "dontShowUpdates").Value.Trim()
-        Assert.Equal("True", stored)
-        Check()
-        Assert.False(P.OnDialog(Of frmUpdate)(Sub(f) f.DialogResult = DialogResult.Cancel, 3))
-        P.Run(Sub()
-                  Global.DX80_UCT.My.MySettings.Default.dontShowUpdates = False
-                  Global.DX80_UCT.My.MySettings.Default.Save()
-              End Sub)
     End Sub
 End Class
