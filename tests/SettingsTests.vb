@@ -96,6 +96,7 @@ Public Class SettingsTests
             Dim file = Path.Combine(Path.GetTempPath(), pair.Item2)
             IO.File.Delete(file)
             P.Run(Sub() ProgramFixture.Click(pair.Item1))
+            Assert.False(P.Run(Function() P.Main.pnlErr.Visible))
             Assert.Equal(pair.Item3, IO.File.ReadAllBytes(file))
             P.Run(Sub() If P.Main.pnlErr.Visible Then ProgramFixture.Click(P.Main.btnErr))
         Next

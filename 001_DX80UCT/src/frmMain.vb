@@ -1432,6 +1432,18 @@ Partial Public Class frmMain
     End Function
 
     ''' <summary>
+    ''' Opens a web address with the desktop's browser; where the runtime cannot do that itself
+    ''' (Mono), the desktop's opener is started with it.
+    ''' </summary>
+    Private Sub OpenAddress(ByVal sAddress As String)
+        Try
+            Process.Start(sAddress)
+        Catch ex As Exception
+            Process.Start("xdg-open", ControlChars.Quote & sAddress & ControlChars.Quote)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Runs once, since the timer is stopped before the check. Any failure ends in the empty Catch
     ''' with no prompt shown: no network, a missing version element, or fewer than three version
     ''' parts.
@@ -1469,11 +1481,11 @@ Partial Public Class frmMain
                     ' A build type other than "32" or "64" opens no download, but the form still
                     ' closes.
                     If BUILD_BIT_TYPE = "32" Then
-                        Process.Start("http://downloads.uct-updates.example/intradoc-cgi/nph-idc_cgi.exe?IdcService=GET_FILE&dDocName=81398-1&RevisionSelectionMethod=Latest&Rendition=web")
+                        OpenAddress("http://downloads.uct-updates.example/intradoc-cgi/nph-idc_cgi.exe?IdcService=GET_FILE&dDocName=81398-1&RevisionSelectionMethod=Latest&Rendition=web")
                         MsgBox("This program will need to close while the new file is downloaded and installed.")
 
                     ElseIf BUILD_BIT_TYPE = "64" Then
-                        Process.Start("http://downloads.uct-updates.example/intradoc-cgi/nph-idc_cgi.exe?IdcService=GET_FILE&dDocName=81398-2&RevisionSelectionMethod=Latest&Rendition=web")
+                        OpenAddress("http://downloads.uct-updates.example/intradoc-cgi/nph-idc_cgi.exe?IdcService=GET_FILE&dDocName=81398-2&RevisionSelectionMethod=Latest&Rendition=web")
                         MsgBox("This program will need to close while the new file is downloaded and installed.")
                     End If
                     My.Settings.dontShowUpdates = updateForm.showAgain 'needed to set this again
