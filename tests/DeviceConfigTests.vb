@@ -117,11 +117,6 @@ Public Class DeviceConfigTests
         Assert.Equal({True, False, True, True, 5}, P.Run(Function() New Object() {pg.cbPowerUp.Checked, pg.cbOutOfSync.Checked, pg.cbGWLink.Checked, pg.cbHostFail.Checked, pg.cbModbusTO.SelectedIndex}))
     End Sub
 
-    Private Function EEPROM(device As String, bank As String, address As String) As Integer
-        Dim m = P.Run(Function() P.Main.readDeviceEEPROM(P.Main.appendCRC("0142" & device & "04" & bank & address), 100))
-        Return Convert.ToInt32(m.rxMessage.Substring(14, 2), 16)
-    End Function
-
     <Fact>
     Public Sub Site_survey_updates_its_bars_from_the_node_until_stopped()
         Dim pg = CType(P.ShowSubPage(1, 3), PgSiteSurvey)
@@ -161,7 +156,7 @@ Public Class DeviceConfigTests
         Assert.Equal(392, doc.Root.Element("io_points").Elements.Count)
         Assert.Equal(64, doc.Root.Element("master_maps").Elements.Count)
         Dim pollBlock = doc.Descendants("block").First(Function(b) b.Element("address").Value = "1109")
-        Dim held = EEPROM("64", "00", "1109")
+        Dim held = P.ReadEEPROM("64", "00", "1109")
         Assert.Equal(held.ToString("X2"), pollBlock.Element("value").Value)
         pollBlock.Element("value").Value = (held Xor &H3F).ToString("X2")
         doc.Save(gwFile)
@@ -170,7 +165,7 @@ Public Class DeviceConfigTests
                   pick("dev_load_filename", gwFile)
               End Sub)
         P.ClickAndAnswer(pg, pg.btnLoad)
-        Assert.Equal(held Xor &H3F, EEPROM("64", "00", "1109"))
+        Assert.Equal(held Xor &H3F, P.ReadEEPROM("64", "00", "1109"))
 
         P.Run(Sub()
                   pg.dev_save_cb.SelectedIndex = 1

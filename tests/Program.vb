@@ -200,6 +200,12 @@ Public Class ProgramFixture
         Pump(100)
     End Sub
 
+    ''' <summary>An EEPROM byte of a device (64 = gateway), read through the program's own readDeviceEEPROM.</summary>
+    Public Function ReadEEPROM(device As String, bank As String, address As String) As Integer
+        Dim m = Run(Function() Main.readDeviceEEPROM(Main.appendCRC("0142" & device & "04" & bank & address), 100))
+        Return Convert.ToInt32(m.rxMessage.Substring(14, 2), 16)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
             If Not gateway.HasExited Then Process.Start("kill", "-TERM " & gateway.Id).WaitForExit()

@@ -9,11 +9,6 @@ Public Class SystemParameterTests
         P = fixture
     End Sub
 
-    Private Function EEPROM(device As String, address As String) As Integer
-        Dim m = P.Run(Function() P.Main.readDeviceEEPROM(P.Main.appendCRC("0142" & device & "0400" & address), 100))
-        Return Convert.ToInt32(m.rxMessage.Substring(14, 2), 16)
-    End Function
-
     <Fact>
     Public Sub Network_size_mode_and_ID_are_sent_and_read_back()
         Dim pg = CType(P.ShowSubPage(3, 0), PgNetworkSize)
@@ -22,7 +17,7 @@ Public Class SystemParameterTests
                   pg.rbLowPower.Checked = True
               End Sub)
         P.ClickAndAnswer(pg, pg.btnSendNetworkSize, True)
-        Assert.Equal(&H32, EEPROM("64", "1100"))
+        Assert.Equal(&H32, P.ReadEEPROM("64", "00", "1100"))
         P.Run(Sub()
                   pg.nn_box.SelectedIndex = 0
                   pg.rbStandardBeacon.Checked = True
@@ -69,7 +64,7 @@ Public Class SystemParameterTests
     <Fact>
     Public Sub Link_timeout_is_read_sent_after_the_warning_and_read_back()
         Dim pg = CType(P.ShowSubPage(3, 2), PgHeartbeatConfig)
-        Dim tdma = EEPROM("64", "1100") And &HF
+        Dim tdma = P.ReadEEPROM("64", "00", "1100") And &HF
         P.ClickAndAnswer(pg, pg.btnGetLinkTO)
         P.Run(Sub()
                   pg.nudHeartbeatInterval.Value = 6
@@ -77,8 +72,8 @@ Public Class SystemParameterTests
               End Sub)
         P.ClickAndAnswer(pg, pg.btnSendLinkTO, True)
         ' node interval 6 s = 96 sixteenths; gateway interval = 2^TDMA x misses + 16 + 96
-        Assert.Equal(96, EEPROM("64", "1117"))
-        Assert.Equal(CInt(2 ^ tdma) * 3 + 16 + 96, EEPROM("64", "1119") + 256 * EEPROM("64", "111A"))
+        Assert.Equal(96, P.ReadEEPROM("64", "00", "1117"))
+        Assert.Equal(CInt(2 ^ tdma) * 3 + 16 + 96, P.ReadEEPROM("64", "00", "1119") + 256 * P.ReadEEPROM("64", "00", "111A"))
         P.Run(Sub()
                   pg.nudHeartbeatInterval.Value = 1
                   pg.nudNumMisses.Value = 0
@@ -95,7 +90,7 @@ Public Class SystemParameterTests
                   pg.two_sec_node_initiated_health_rb.Checked = True
               End Sub)
         P.ClickAndAnswer(pg, pg.btnSendHealth)
-        Assert.Equal({2, 1}, {EEPROM("02", "1107"), EEPROM("02", "111E")})
+        Assert.Equal({2, 1}, {P.ReadEEPROM("02", "00", "1107"), P.ReadEEPROM("02", "00", "111E")})
         P.Run(Sub() pg.gw_initiated_health_ps_off_rb.Checked = True)
         P.ClickAndAnswer(pg, pg.btnGetHealth)
         Assert.True(P.Run(Function() pg.two_sec_node_initiated_health_rb.Checked))

@@ -223,37 +223,25 @@ Namespace libSXI.SXI.DX80
 
         ''' <summary>The custom I/O settings (preset Nothing) or a preset's; empty when the file is missing or broken.</summary>
         Public Shared Function LoadIOSettings(preset As String) As clsDeviceMonitorSettingsList
-            Dim doc = If(preset Is Nothing, LoadDoc(clsDeviceMonitorSettings.SettingsFileIO), LoadDoc(clsDeviceMonitorPreset.PresetFile(preset)))
-            Dim l As New clsDeviceMonitorSettingsList
-            Try
-                For Each x In doc.Descendants("Device")
-                    l.Add(clsDeviceMonitorSettings.FromXml(x))
-                Next
-            Catch
-                l.Clear()
-            End Try
-            Return l
+            Return LoadList(New clsDeviceMonitorSettingsList, If(preset Is Nothing, clsDeviceMonitorSettings.SettingsFileIO, clsDeviceMonitorPreset.PresetFile(preset)),
+                            "Device", AddressOf clsDeviceMonitorSettings.FromXml)
         End Function
 
         Public Shared Function LoadGaugeSettings(preset As String) As clsDeviceMonitorGaugeSettingsList
-            Dim doc = If(preset Is Nothing, LoadDoc(clsDeviceMonitorGaugeSettings.SettingsFileGauges), LoadDoc(clsDeviceMonitorPreset.PresetFile(preset)))
-            Dim l As New clsDeviceMonitorGaugeSettingsList
+            Return LoadList(New clsDeviceMonitorGaugeSettingsList, If(preset Is Nothing, clsDeviceMonitorGaugeSettings.SettingsFileGauges, clsDeviceMonitorPreset.PresetFile(preset)),
+                            "Gauge", AddressOf clsDeviceMonitorGaugeSettings.FromXml)
+        End Function
+
+        ''' <summary>Fills the list with each element of that name in the file; empty when the file is missing or broken.</summary>
+        Private Shared Function LoadList(Of TList As List(Of T), T)(l As TList, file As String, element As String, parse As Func(Of XElement, T)) As TList
             Try
-                For Each x In doc.Descendants("Gauge")
-                    l.Add(clsDeviceMonitorGaugeSettings.FromXml(x))
+                For Each x In XDocument.Load(file).Descendants(element)
+                    l.Add(parse(x))
                 Next
             Catch
                 l.Clear()
             End Try
             Return l
-        End Function
-
-        Private Shared Function LoadDoc(file As String) As XDocument
-            Try
-                Return XDocument.Load(file)
-            Catch
-                Return New XDocument(New XElement("Settings"))
-            End Try
         End Function
 
         Friend Shared Sub SaveSettings(file As String, io As IEnumerable(Of clsDeviceMonitorSettings),
