@@ -62,12 +62,44 @@ Public Class IOMappingTests
     End Sub
 
     <Fact>
-    Public Sub Send_refuses_without_a_device_and_with_two_rows_to_one_destination()
+    Public Sub A_whole_destination_row_is_sent_and_read_back()
+        Dim pg = CType(P.ShowPage(2), PgIOMapping)
+        Choose(pg, 3)
+        Choose(pg, 0)
+        ' the gateway's I/O 1 and 2 (4-20 mA inputs) to Node 1's outputs 9 and 10
+        P.Run(Sub()
+                  Dev(pg, 0).SelectedIndex = 2 : IO(pg, 0).SelectedIndex = 1
+                  Dev(pg, 1).SelectedIndex = 2 : IO(pg, 1).SelectedIndex = 2
+              End Sub)
+        Assert.True(P.Run(Function() pg.dest_units_1.Enabled AndAlso pg.dest_null_1.Enabled AndAlso pg.dest_span_1.Enabled AndAlso
+                                     pg.df_output_0.Enabled AndAlso pg.df_check_box_0.Enabled))
+        P.Run(Sub()
+                  pg.dest_units_1.SelectedItem = "0-20 mA"
+                  pg.dest_null_1.Value = 6 : pg.dest_span_1.Value = 8 : pg.df_output_0.Value = 12
+                  pg.df_check_box_1.Checked = True
+              End Sub)
+        Assert.Equal("", Send(pg))
+        Choose(pg, 1)
+        Choose(pg, 0)
+        Assert.Equal("0-20 mA/6/8/12/False", P.Run(Function() String.Join("/", pg.dest_units_1.Text, pg.dest_null_1.Value,
+                                                                       pg.dest_span_1.Value, pg.df_output_0.Value, pg.df_check_box_0.Checked)))
+        ' Hold Last State
+        Assert.True(P.Run(Function() pg.df_check_box_1.Checked AndAlso Not pg.df_output_1.Enabled))
+    End Sub
+
+    <Fact>
+    Public Sub Send_refuses_without_a_device_out_of_range_null_and_span_and_two_rows_to_one_destination()
         Dim pg = CType(P.ShowPage(2), PgIOMapping)
         P.Run(Sub() pg.dev_num_box.SelectedIndex = -1)
         Assert.Contains("You must first select a Device", Send(pg))
         Choose(pg, 2)
         Dim sent = ProgramFixture.ReceivedCount()
+        ' Node 2's I/O 1 is 4-20 mA: null 15 and span 10 pass 20
+        P.Run(Sub()
+                  Dev(pg, 0).SelectedIndex = 2 : IO(pg, 0).SelectedIndex = 1
+                  pg.dest_null_1.Value = 15 : pg.dest_span_1.Value = 10
+              End Sub)
+        Assert.Contains("Null and Span are out of range for I/O point 1", Send(pg))
         P.Run(Sub()
                   For Each i In {3, 5}
                       Dev(pg, i).SelectedIndex = 10
