@@ -7,11 +7,9 @@ Namespace PerpetuumSoft.Widgets
 
     Public Enum BevelStyle
         None = 0
-        Raised = 1
     End Enum
 
     Public Enum Orientation
-        Horizontal = 0
         Vertical = 1
     End Enum
 
@@ -100,7 +98,7 @@ Namespace PerpetuumSoft.Widgets
         End Property
 
         ''' <summary>The tank's outline inside the control, beside its scale.</summary>
-        Public ReadOnly Property TankBounds As Rectangle
+        Private ReadOnly Property TankBounds As Rectangle
             Get
                 Dim w = Math.Max(4, Math.Min(BarWidth, Width - 40))
                 Dim x = If(TicksPosition = SliderElementsPosition.Left, Width - w - 4, 4)

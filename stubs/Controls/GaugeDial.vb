@@ -49,7 +49,7 @@ Namespace ctlGauge
         End Property
 
         ''' <summary>Angle in degrees of the needle: 145 at MinValue, sweeping 250 to MaxValue.</summary>
-        Public ReadOnly Property NeedleAngle As Single
+        Private ReadOnly Property NeedleAngle As Single
             Get
                 Dim f As Single = 0
                 If _max <> _min Then f = (_value - _min) / (_max - _min)

@@ -13,8 +13,6 @@ Namespace Microsoft.VisualBasic.PowerPacks
 
     Public Enum FillGradientStyle
         None = 0
-        Horizontal = 1
-        Vertical = 2
         Central = 3
     End Enum
 

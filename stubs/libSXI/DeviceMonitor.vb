@@ -65,7 +65,7 @@ Namespace libSXI.SXI.DX80
         End Property
 
         ''' <summary>0 for "Gateway", n for "Node n".</summary>
-        Public ReadOnly Property DeviceNumber As Integer
+        Private ReadOnly Property DeviceNumber As Integer
             Get
                 Dim n As Integer
                 If Name IsNot Nothing AndAlso Name.StartsWith("Node ", StringComparison.OrdinalIgnoreCase) AndAlso
@@ -322,7 +322,7 @@ Namespace libSXI.SXI.DX80
             End Select
         End Function
 
-        Public Shared Function UnitName(eType As DeviceOutputTypes) As String
+        Private Shared Function UnitName(eType As DeviceOutputTypes) As String
             Select Case eType
                 Case DeviceOutputTypes.mA4to20, DeviceOutputTypes.mA0to20 : Return "mA"
                 Case DeviceOutputTypes.Discrete : Return "0/1"

@@ -59,8 +59,8 @@ Namespace libSXI.SXI.Modbus
         Public Property ID As String = "01"
         Public Property CommandType As ModbusCommands
         Public Property Values As New List(Of Integer)
-        Public Property StartAddress As Integer
-        Public Property RegisterCount As Integer
+        Private Property StartAddress As Integer
+        Private Property RegisterCount As Integer
         Public Property MapIndex As Integer Implements IModbusCommand_x67_ReadMasterMap.Index
         Public Property Register As Integer Implements IModbusCommand_x67_ReadMasterMap.LocalRegister
         Public Property RemoteRegister As Integer Implements IModbusCommand_x67_ReadMasterMap.RemoteRegister
@@ -68,12 +68,12 @@ Namespace libSXI.SXI.Modbus
         Public Property PollTimeout As Integer Implements IModbusCommand_x67_ReadMasterMap.PollTimeout
         Public Property ThresholdPercentage As Integer
         Public Property Hysteresis As Integer
-        Public Property Delay As Integer
+        Private Property Delay As Integer
         Public Property ErrorCode As Integer Implements IModbusCommand_ErrorResponse.ErrorCode
         Public Property ExceptionCode As Integer Implements IModbusCommand_ErrorResponse.ExceptionCode
 
         ''' <summary>A read of Count holding registers from the zero-based Address.</summary>
-        Public Shared Function ReadHoldingRegisters(Address As Integer, Count As Integer) As clsModbusCommand
+        Friend Shared Function ReadHoldingRegisters(Address As Integer, Count As Integer) As clsModbusCommand
             Return New clsModbusCommand With {.CommandType = ModbusCommands.x03_ReadHoldingRegister,
                                               .StartAddress = Address, .RegisterCount = Count}
         End Function
@@ -104,7 +104,7 @@ Namespace libSXI.SXI.Modbus
         ''' The 10-byte master map: index(1) local register(2) remote register(2) slave ID(1)
         ''' poll timeout(2) threshold(1) hysteresis(1), as 20 hex characters.
         ''' </summary>
-        Public Function MasterMapPayload() As String
+        Private Function MasterMapPayload() As String
             Return H(MapIndex, 2) & H(Register, 4) & H(RemoteRegister, 4) & H(RemoteID, 2) &
                    H(PollTimeout, 4) & H(ThresholdPercentage, 2) & H(Hysteresis, 2)
         End Function
@@ -119,13 +119,6 @@ Namespace libSXI.SXI.Modbus
             Select Case CommandType
                 Case ModbusCommands.x03_ReadHoldingRegister
                     s &= H(StartAddress, 4) & H(RegisterCount, 4)
-                Case ModbusCommands.x06_WriteSingleRegister
-                    s &= H(StartAddress, 4) & H(Values(0), 4)
-                Case ModbusCommands.x10_WriteMultipleRegisters
-                    s &= H(StartAddress, 4) & H(Values.Count, 4) & H(Values.Count * 2, 2)
-                    For Each v In Values
-                        s &= H(v, 4)
-                    Next
                 Case ModbusCommands.x66_WriteMasterMap
                     s &= MasterMapPayload()
                 Case ModbusCommands.x67_ReadMasterMap
@@ -137,7 +130,7 @@ Namespace libSXI.SXI.Modbus
         End Function
 
         ''' <summary>CRC-16/Modbus (init FFFF, polynomial A001), low byte then high byte.</summary>
-        Public Shared Function AppendCRC(hexText As String) As String
+        Private Shared Function AppendCRC(hexText As String) As String
             Dim crc As Integer = &HFFFF
             For i As Integer = 0 To hexText.Length \ 2 - 1
                 crc = crc Xor Convert.ToInt32(hexText.Substring(i * 2, 2), 16)
@@ -178,12 +171,8 @@ Namespace libSXI.SXI.Modbus
                     For i As Integer = 0 To n - 1
                         c.Values.Add(b(3 + i * 2) * 256 + b(4 + i * 2))
                     Next
-                Case ModbusCommands.x06_WriteSingleRegister
-                    c.StartAddress = b(2) * 256 + b(3)
-                    c.Values.Add(b(4) * 256 + b(5))
-                Case ModbusCommands.x10_WriteMultipleRegisters
-                    c.StartAddress = b(2) * 256 + b(3)
-                    c.RegisterCount = b(4) * 256 + b(5)
+                Case ModbusCommands.x06_WriteSingleRegister, ModbusCommands.x10_WriteMultipleRegisters,
+                     ModbusCommands.x68_MasterModeTimeDelay
                 Case ModbusCommands.x66_WriteMasterMap, ModbusCommands.x67_ReadMasterMap
                     If b.Count >= 12 Then
                         c.MapIndex = b(2)
@@ -194,8 +183,6 @@ Namespace libSXI.SXI.Modbus
                         c.ThresholdPercentage = b(10)
                         c.Hysteresis = b(11)
                     End If
-                Case ModbusCommands.x68_MasterModeTimeDelay
-                    If b.Count > 2 Then c.Delay = b(2)
                 Case Else
                     Throw New FormatException("Unknown function code " & Hex(fn))
             End Select

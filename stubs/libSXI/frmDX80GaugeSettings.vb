@@ -19,13 +19,12 @@ Namespace libSXI.SXI.DX80
 
         Public Class DX80DeviceReadRequestEventArgs
             Inherits EventArgs
-            Public Property Device As String
         End Class
 
-        Public Event SettingsSaved As EventHandler
-        Public Event GaugeError As EventHandler(Of DX80GaugeErrorEventArgs)
-        Public Event DeviceReadRequest As EventHandler(Of DX80DeviceReadRequestEventArgs)
-        Public Event PresetSaved As EventHandler
+        Friend Event SettingsSaved As EventHandler
+        Friend Event GaugeError As EventHandler(Of DX80GaugeErrorEventArgs)
+        Friend Event DeviceReadRequest As EventHandler(Of DX80DeviceReadRequestEventArgs)
+        Friend Event PresetSaved As EventHandler
 
         Private ReadOnly mDevices As New List(Of clsDeviceMonitorSettings)
         Private mShown As Integer = -1
