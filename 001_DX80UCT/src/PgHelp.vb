@@ -17,12 +17,7 @@ Public Class PgHelp
         Dim sPath As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), sName)
         Try
             System.IO.File.WriteAllBytes(sPath, doc)
-            Try
-                Process.Start(New ProcessStartInfo(sPath) With {.UseShellExecute = True})
-            Catch
-                ' Where the runtime cannot open a document itself (Mono), the desktop's opener is used.
-                Process.Start("xdg-open", ControlChars.Quote & sPath & ControlChars.Quote)
-            End Try
+            frmMain.OpenAddress(sPath)
         Catch ex As Exception
             frmMain.CommsErr("The document could not be opened: " & sPath & Environment.NewLine & ex.Message, "DX80 UCT ERROR")
         End Try

@@ -1432,10 +1432,10 @@ Partial Public Class frmMain
     End Function
 
     ''' <summary>
-    ''' Opens a web address with the desktop's browser; where the runtime cannot do that itself
-    ''' (Mono), the desktop's opener is started with it.
+    ''' Opens a web address or a document with the desktop's handler; where the runtime cannot do
+    ''' that itself (Mono), the desktop's opener is started with it.
     ''' </summary>
-    Private Sub OpenAddress(ByVal sAddress As String)
+    Friend Sub OpenAddress(ByVal sAddress As String)
         Try
             Process.Start(sAddress)
         Catch ex As Exception

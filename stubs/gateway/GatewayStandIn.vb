@@ -60,9 +60,10 @@ Public Module GatewayStandIn
             If p(0) = "node" Then
                 Regs(CInt(p(1)) * 16 + 7) = &H80
             ElseIf p(0) = "io" Then
+                Dim dev = Convert.ToInt32(p(1), 16)
                 For pp = Convert.ToInt32(p(2), 16) To Convert.ToInt32(p(3), 16)
-                    EE(EEKey(Convert.ToInt32(p(1), 16), 0, pp * 256 + 1)) = 1
-                    EE(EEKey(Convert.ToInt32(p(1), 16), 0, pp * 256 + &H10)) = CInt(p(4))
+                    EE(EEKey(dev, 0, pp * 256 + 1)) = 1
+                    EE(EEKey(dev, 0, pp * 256 + &H10)) = CInt(p(4))
                 Next
             ElseIf p(0) = "ee" Then
                 Dim addr = Convert.ToInt32(p(3), 16)
