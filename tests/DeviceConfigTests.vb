@@ -82,6 +82,19 @@ Public Class DeviceConfigTests
         P.Run(Sub() pg.ecm_param_box.SelectedIndex = 0)
         P.ClickAndAnswer(pg, pg.btnECMGet)
         Assert.Equal(42D, P.Run(Function() pg.ecm_val_box.Value))
+        Assert.False(P.Run(Function() P.Main.isCommunicating OrElse P.Main.getRegFlag))
+        ' a stored value past the parameter's range (0-255) is reported, and the page is free again
+        P.WriteRegister(31, 300)
+        P.WriteRegister(30, &H8901)
+        P.ClickAndAnswer(pg, pg.btnECMGet)
+        Assert.True(P.Run(Function() P.Main.pnlErr.Visible AndAlso P.Main.status_error_2.Visible AndAlso Not P.Main.isCommunicating))
+        P.Run(Sub() ProgramFixture.Click(P.Main.btnErr))
+        Assert.True(P.Run(Function() pg.Enabled))
+        ' a Get without a device leaves nothing marked busy
+        P.Run(Sub() pg.ecm_dev_box.SelectedIndex = -1)
+        P.ClickAndAnswer(pg, pg.btnECMGet)
+        Assert.Contains("select a Device first", P.Run(Function() P.Main.lblCommsErr.Text))
+        Assert.False(P.Run(Function() P.Main.isCommunicating OrElse P.Main.getRegFlag))
     End Sub
 
     <Fact>
@@ -115,6 +128,11 @@ Public Class DeviceConfigTests
               End Sub)
         P.ClickAndAnswer(pg, pg.btnDocGet)
         Assert.Equal({True, False, True, True, 5}, P.Run(Function() New Object() {pg.cbPowerUp.Checked, pg.cbOutOfSync.Checked, pg.cbGWLink.Checked, pg.cbHostFail.Checked, pg.cbModbusTO.SelectedIndex}))
+        ' a stored timeout past the twelve entries selects none
+        Assert.True(P.Send("01416403010104" & "0D").isValid)
+        P.ClickAndAnswer(pg, pg.btnDocGet)
+        Assert.True(P.Run(Function() pg.cbModbusTO.SelectedIndex = -1 AndAlso P.Main.status_success_2.Visible))
+        Assert.True(P.Send("01416403010104" & "06").isValid)
     End Sub
 
     <Fact>
@@ -137,6 +155,11 @@ Public Class DeviceConfigTests
         P.Pump(1000)
         Assert.Equal(stopped, ProgramFixture.ReceivedCount())
         Assert.Equal("Start", P.Run(Function() pg.btnStartSiteSurvey.lblText.Text))
+        ' leaving the page stops a running survey in the device
+        P.Run(Sub() ProgramFixture.Click(pg.btnStartSiteSurvey))
+        Assert.True(P.WaitFor(Function() ProgramFixture.ReceivedSince(stopped).Contains("0106000E2002")))
+        P.ShowPage(5)
+        Assert.True(P.WaitFor(Function() ProgramFixture.ReceivedSince(stopped).Contains("0106000E2000")))
     End Sub
 
     <Fact>
@@ -182,5 +205,11 @@ Public Class DeviceConfigTests
         P.Run(Sub() pg.dev_load_cb.SelectedIndex = 5)
         P.ClickAndAnswer(pg, pg.btnLoad, False)
         Assert.DoesNotContain(ProgramFixture.ReceivedSince(sent), Function(f) f.StartsWith("0141"))
+        ' a file that cannot be written is reported, not shown as saved
+        P.Run(Sub() pick("dev_save_filename", IO.Path.Combine(P.UserData, "missing", "node.xml")))
+        P.ClickAndAnswer(pg, pg.btnSave)
+        Assert.True(P.Run(Function() P.Main.pnlErr.Visible AndAlso P.Main.status_error_2.Visible))
+        P.Run(Sub() ProgramFixture.Click(P.Main.btnErr))
+        Assert.True(P.Run(Function() pg.Enabled))
     End Sub
 End Class

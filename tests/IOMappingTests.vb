@@ -108,5 +108,32 @@ Public Class IOMappingTests
               End Sub)
         Assert.EndsWith("Device 9 I/O  9", Send(pg).TrimEnd())
         Assert.DoesNotContain(ProgramFixture.ReceivedSince(sent), Function(f) f.StartsWith("0164"))
+        ' a default output of 20 mA does not fit the 4-20 mA scale: the send stops with an error
+        P.Run(Sub()
+                  For Each i In {3, 5}
+                      IO(pg, i).SelectedIndex = 0
+                      Dev(pg, i).SelectedIndex = 0
+                  Next
+                  pg.dest_null_1.Value = 5 : pg.dest_span_1.Value = 5 : pg.df_output_0.Value = 20
+              End Sub)
+        Assert.Contains("too large", Send(pg))
+        Assert.False(P.Run(Function() P.Main.isCommunicating))
+        ' a destination that does not answer is named, and shown as an error
+        Dim settings = Global.DX80_UCT.My.MySettings.Default
+        Try
+            P.Run(Sub()
+                      settings.mbTimeout = 200
+                      P.Main.GetSettingsPage.DX80_SLAVE_ID.Value = 9
+                      Dev(pg, 6).SelectedIndex = 6
+                      IO(pg, 6).SelectedIndex = 1
+                  End Sub)
+            Assert.Contains("Node 5 is not responding", P.Run(Function() P.Main.lblCommsErr.Text.Replace(vbCrLf, " ")))
+            Assert.True(P.Run(Function() P.Main.status_error_2.Visible AndAlso Not P.Main.status_success_2.Visible))
+        Finally
+            P.Run(Sub()
+                      P.Main.GetSettingsPage.DX80_SLAVE_ID.Value = 1
+                      settings.mbTimeout = 2000
+                  End Sub)
+        End Try
     End Sub
 End Class

@@ -71,6 +71,7 @@ Public Class MasterModeTests
         P.Post(Sub() ProgramFixture.Click(pg.cmdRemoteIOSend))
         Assert.Contains("Rule 1 : RemoteType", P.OnMessageBox(DialogResult.OK))
         Assert.True(P.WaitFor(Function() pg.Enabled))
+        Assert.True(P.Run(Function() P.Main.status_error_2.Visible))
         SetRule(pg, 0, 0, "None", "None", 0, 1, 450)
         SetRule(pg, 1, 12, "Reads From", "Coil (output)", 3, 5, 500)
         P.Post(Sub() ProgramFixture.Click(pg.cmdRemoteIOSend))

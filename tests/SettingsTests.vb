@@ -27,6 +27,19 @@ Public Class SettingsTests
         P.ClickAndAnswer(s, s.btnConnect)
         Assert.Equal("Connected: /dev/ttyACM0@19200 bps", P.Run(Function() P.Main.status_com_2.Text))
         Assert.False(P.Run(Function() s.ComPortsBox.Enabled))
+        ' Connect with no port chosen reports it and leaves the program not connected
+        P.ClickAndAnswer(s, s.btnDisconnect)
+        P.Run(Sub()
+                  s.ComPortsBox.SelectedIndex = -1
+                  s.ComPortsBox.Text = ""
+              End Sub)
+        P.ClickAndAnswer(s, s.btnConnect)
+        Assert.True(P.Run(Function() P.Main.pnlErr.Visible AndAlso Not P.Main.validCommunication))
+        P.Run(Sub() ProgramFixture.Click(P.Main.btnErr))
+        Assert.True(P.Run(Function() s.Enabled))
+        P.Run(Sub() s.ComPortsBox.Text = "/dev/ttyACM0")
+        P.ClickAndAnswer(s, s.btnConnect)
+        Assert.True(P.Run(Function() P.Main.validCommunication))
     End Sub
 
     <Fact>

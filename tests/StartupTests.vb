@@ -59,6 +59,12 @@ Public Class StartupTests
             P.Pump(300)
             Assert.Equal(3, ProgramFixture.ReceivedSince(sent).Where(Function(f) f = "0903000F0001").Count())
             Assert.True(P.Run(Function() P.Main.txrx(P.Main.appendCRC("0103000F0001"), 6).isValid))
+            ' while another transfer is still running, a second one gets no reply to use
+            Dim busy = GetType(frmMain).GetField("gBusyComms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.False(P.Run(Function()
+                                   busy.SetValue(P.Main, True)
+                                   Return P.Main.txrx(P.Main.appendCRC("0103000F0001"), 6).isValid
+                               End Function))
         Finally
             P.Run(Sub() settings.mbTimeout = 2000)
         End Try

@@ -36,6 +36,15 @@ Public Class SystemParameterTests
         P.Run(Sub() pg.nudNetworkSize.Value = 0)
         P.ClickAndAnswer(pg, pg.btnGetNetworkID)
         Assert.Equal(17D, P.Run(Function() pg.nudNetworkSize.Value))
+        ' an ID past the box's 31 held by the gateway is reported, and the page is free again
+        P.WriteRegister(15, 40)
+        P.WriteRegister(14, &H9321)
+        P.ClickAndAnswer(pg, pg.btnGetNetworkID)
+        Assert.True(P.Run(Function() P.Main.pnlErr.Visible AndAlso Not P.Main.isCommunicating))
+        P.Run(Sub() ProgramFixture.Click(P.Main.btnErr))
+        Assert.True(P.Run(Function() pg.Enabled))
+        P.WriteRegister(15, 17)
+        P.WriteRegister(14, &H9321)
     End Sub
 
     <Fact>

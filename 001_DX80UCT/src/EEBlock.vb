@@ -13,9 +13,9 @@ Public Class EEBlock
     ''' fit a UInt16.
     ''' </summary>
     Sub New(Optional ByVal addr As String = "", Optional ByVal val As String = "", Optional ByVal ee As String = "")
-        __BlockValue = Int("&H" & val)
-        __BlockAddress = Int("&H" & addr)
-        __EE_number = Int("&H" & ee)
+        __BlockValue = Int("&H0" & val)
+        __BlockAddress = Int("&H0" & addr)
+        __EE_number = Int("&H0" & ee)
     End Sub
 
     Public Property Address() As UInt16

@@ -12,10 +12,10 @@ Public Class IOPoint
     ''' UInt16, or the conversion throws.
     ''' </summary>
     Public Sub New(Optional ByVal InNodeNum As String = "", Optional ByVal InNodePt As String = "", Optional ByVal OutNodeNum As String = "", Optional ByVal OutNodePt As String = "")
-        __InputNodeNumber = Int("&H" & InNodeNum)
-        __InputPointNumber = Int("&H" & InNodePt)
-        __OutputNodeNumber = Int("&H" & OutNodeNum)
-        __OutputPointNumber = Int("&H" & OutNodePt)
+        __InputNodeNumber = Int("&H0" & InNodeNum)
+        __InputPointNumber = Int("&H0" & InNodePt)
+        __OutputNodeNumber = Int("&H0" & OutNodeNum)
+        __OutputPointNumber = Int("&H0" & OutNodePt)
     End Sub
 
     Public Property InputNodeNumber() As UInt16

@@ -37,16 +37,19 @@ Public Class PgDeviceInformation
         sender.BackColor = Color.DimGray
         sender.ForeColor = Color.LightYellow
         ' The whole page stays disabled while the synchronous exchange runs, so further clicks
-        ' cannot start a second request. It is enabled again even when a handler exits early.
+        ' cannot start a second request. It is enabled again even when a handler exits early or throws.
         Me.Enabled = False
-        If pb.Name = btnFactoryInfo.Name Then
-            btnFactoryInfo_Click()
-        ElseIf pb.Name = btnDocGet.Name Then
-            btnDocGet_Click()
-        ElseIf pb.Name = btnDocSend.Name Then
-            btnDocSend_Click()
-        End If
-        Me.Enabled = True
+        Try
+            If pb.Name = btnFactoryInfo.Name Then
+                btnFactoryInfo_Click()
+            ElseIf pb.Name = btnDocGet.Name Then
+                btnDocGet_Click()
+            ElseIf pb.Name = btnDocSend.Name Then
+                btnDocSend_Click()
+            End If
+        Finally
+            Me.Enabled = True
+        End Try
     End Sub
 
     Public Function get_doc_value() As String
@@ -240,8 +243,9 @@ Public Class PgDeviceInformation
 
 
         ' This undoes the +1 applied when sending. Stored values 1 to 12 map onto the twelve
-        ' timeout entries. A stored 0 gives -1, which leaves the list with nothing selected.
-        cbModbusTO.SelectedIndex = t_val - 1
+        ' timeout entries. A stored 0, or a value past the list such as an erased FF, leaves the
+        ' list with nothing selected.
+        cbModbusTO.SelectedIndex = If(t_val > cbModbusTO.Items.Count, -1, t_val - 1)
         btnDocGet.Enabled = True
         btnDocSend.Enabled = True
 

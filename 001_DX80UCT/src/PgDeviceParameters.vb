@@ -331,19 +331,31 @@ Public Class PgDeviceParameters
                 regVal = Int("&H" & ret.rxMessage.Substring(6, 4))
                 ecm_gb.Enabled = True
                 ' This shows the read-back value in whichever control the parameter uses, so after
-                ' a send the page shows what the device returned.
-                set_param_val(regVal)
+                ' a send the page shows what the device returned. A value outside the parameter's
+                ' range cannot be shown, and is reported as an error.
+                Try
+                    set_param_val(regVal)
+                Catch ex As Exception
+                    frmMain.isCommunicating = False
+                    frmMain.getRegFlag = False
+                    frmMain.showError()
+                    frmMain.CommsErr(ex.Message, "DX80 UCT ERROR")
+                    Exit Sub
+                End Try
             Else
                 frmMain.isCommunicating = False
+                frmMain.getRegFlag = False
                 ecm_gb.Enabled = True
                 frmMain.showError()
                 frmMain.CommsErr("Device: " & ecm_dev_box.Text & " is not responding.", "DX80 UCT ERROR")
                 Exit Sub
             End If
-            frmMain.isCommunicating = False
             frmMain.showSuccess()
 
         End If
+        ' The checks above and a completed transaction both end here.
+        frmMain.isCommunicating = False
+        frmMain.getRegFlag = False
     End Sub
 
     Function set_ecm_params() As Boolean

@@ -67,6 +67,9 @@ Public Class PgDeviceRestore
 
                     Exit Sub
                 End If
+            Else
+                frmMain.clearDisplay()
+                Exit Sub
             End If
             frmMain.progress_bar.Value = 100
             frmMain.showSuccess()

@@ -212,6 +212,8 @@ Public Class PgHeartbeatConfig
             Catch ex As Exception
                 nudNumMisses.Value = CDec(0.00)
             End Try
+            ' The device value is shown again, since the misses change rewrote it from the controls.
+            gwHeartbeatInterval.Text = (gGWInterval * 0.0625 * 2.0).ToString()
             frmMain.showSuccess()
         End If
 

@@ -176,14 +176,27 @@ Partial Public Class PgIOMapping
                     contorlstr = dest_id
                     dest_id = contorlstr
                     dest_id = dest_id & Hex(io_list(counter - 1).SelectedIndex + 8).PadLeft(2, "0") & "16"
+                    ' Both are cleared first, so a value left from an earlier point cannot turn
+                    ' this one into "FFFF" below.
+                    val = 0
+                    uval = 0
                     'milliamp
-                    If source_units_list(counter - 1).Tag = 6 Or source_units_list(counter - 1).Tag = 7 Or source_units_list(counter - 1).Tag = 8 Or source_units_list(counter - 1).Tag = 9 Then
-                        val = df_output_list(counter - 1).Value * df_val_list(counter - 1)
-                        high = Hex(val).PadLeft(4, "0")
-                    Else
-                        uval = (df_output_list(counter - 1).Value - df_output_list(counter - 1).Minimum) * df_val_list(counter - 1)
-                        high = Hex(uval).PadLeft(4, "0")
-                    End If
+                    ' A scaled value that does not fit, such as 20 mA on a 4-20 mA source, stops
+                    ' the send with an error.
+                    Try
+                        If source_units_list(counter - 1).Tag = 6 Or source_units_list(counter - 1).Tag = 7 Or source_units_list(counter - 1).Tag = 8 Or source_units_list(counter - 1).Tag = 9 Then
+                            val = df_output_list(counter - 1).Value * df_val_list(counter - 1)
+                            high = Hex(val).PadLeft(4, "0")
+                        Else
+                            uval = (df_output_list(counter - 1).Value - df_output_list(counter - 1).Minimum) * df_val_list(counter - 1)
+                            high = Hex(uval).PadLeft(4, "0")
+                        End If
+                    Catch ex As Exception
+                        frmMain.isCommunicating = False
+                        frmMain.CommsErr(ex.Message, "DX80 UCT ERROR")
+                        frmMain.showError()
+                        Exit Sub
+                    End Try
 
                     ' A checked box always sends "FFFF", whatever value was entered.
                     If CBool((uval >= &HFFFF Or val = -1) Or df_check_list(counter - 1).Checked) Then
@@ -267,9 +280,11 @@ Partial Public Class PgIOMapping
                             End If
                         End If
                     Catch ex As Exception
-                        ' This only reports the error. The loop goes on to the deadband and later
-                        ' points, and isCommunicating stays True until the end.
+                        ' The error ends the send, as a failed exchange does.
+                        frmMain.isCommunicating = False
                         frmMain.CommsErr(ex.Message, "DX80 UCT ERROR")
+                        frmMain.showError()
+                        Exit Sub
                     End Try
                     'By here, offset is taken care of.
                     'Do deadband for current set only
@@ -315,7 +330,10 @@ Partial Public Class PgIOMapping
                             End If
                         End If
                     Catch ex As Exception
-
+                        frmMain.isCommunicating = False
+                        frmMain.CommsErr(ex.Message, "DX80 UCT ERROR")
+                        frmMain.showError()
+                        Exit Sub
                     End Try
                 End If
                 messagestr = ""

@@ -142,7 +142,7 @@ Partial Public Class PgIOMapping
     Private Sub updateDestIOEnabled(ByVal Buffer As String)
         Dim source_low As UInt16
 
-        source_low = CUShort(Int(Buffer.Substring(14, 2)))
+        source_low = CUShort(Int("&H" & Buffer.Substring(14, 2)))
         If source_low = 0 Then
             'Link does not exist
             dest_units_list(global_current_index - 1).Enabled = False

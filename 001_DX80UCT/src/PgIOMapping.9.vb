@@ -182,7 +182,7 @@ Partial Public Class PgIOMapping
                         btnSendIOLinking.Enabled = True
                         dev_num_box.Enabled = True
 
-                        frmMain.showSuccess()
+                        frmMain.showError()
                         Return
                     End If
 
@@ -314,7 +314,7 @@ Partial Public Class PgIOMapping
 
             'exit and comm error
             frmMain.isCommunicating = False
-            frmMain.CommsErr("Device: " & dev_num_box.Text & " is not responding.", "DX80 UCT ERROR")
+            frmMain.CommsErr("Device: " & devnum_list(i - 1).Text & " is not responding.", "DX80 UCT ERROR")
             frmMain.showError()
 
             Return False

@@ -658,6 +658,7 @@ done_loading_649:
             retStr = Hex(frmMain.GetSettingsPage.DX80_SLAVE_ID.Value).PadLeft(2, "0") & "67" & Hex(cnt).PadLeft(2, "0")
             retStr = frmMain.appendCRC(retStr)
             If frmMain.txrx(retStr, 200, False, False, "").isValid = False Then
+                frmMain.progress_bar.Maximum = 100
                 frmMain.showError()
                 frmMain.CommsErr("Gateway is not responding.", "DX80 UCT ERROR")
                 Exit Sub
@@ -682,7 +683,7 @@ done_loading_649:
         Dim timeTaken As TimeSpan = Now.Subtract(startTime)
         frmMain.progress_bar.Maximum = 100
 
-        doSave()
+        If Not doSave() Then Exit Sub
 
         frmMain.showSuccess()
 
@@ -691,9 +692,9 @@ done_loading_649:
     ''' <summary>
     ''' The file root is eeproms. It holds model_number, device_type and eeprom val 64, and for a
     ''' gateway also eeprom val 649, io_points and master_maps. The loader finds these by tag name
-    ''' and by their text.
+    ''' and by their text. Returns False when the file could not be written.
     ''' </summary>
-    Private Sub doSave()
+    Private Function doSave() As Boolean
 
         Dim cnt As Integer = 0
 
@@ -796,14 +797,20 @@ done_loading_649:
         End If
 
         If dev_save_filename <> "" Then
-            newDoc.Save(dev_save_filename)
+            Try
+                newDoc.Save(dev_save_filename)
+            Catch ex As Exception
+                frmMain.showError()
+                frmMain.CommsErr(ex.Message, "DX80 UCT ERROR")
+                Return False
+            End Try
         Else
 
             frmMain.CommsErr("You must first enter a filename.", "DX80 UCT ERROR")
         End If
 
-
-    End Sub
+        Return True
+    End Function
 
     Private Sub save_node_info()
 
@@ -904,7 +911,7 @@ done_loading_649:
         Next
 
 
-        doSave()
+        If Not doSave() Then Exit Sub
         frmMain.showSuccess()
 
     End Sub

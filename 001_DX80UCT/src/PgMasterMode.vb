@@ -382,6 +382,7 @@ Public Class PgMasterMode
             If bInvalidData = True Then
 
                 MsgBox(sb.ToString(), MsgBoxStyle.OkOnly)
+                bReturn = False
 
             Else
 
@@ -1082,7 +1083,7 @@ Public Class PgMasterMode
                 iPollValue = 1000
             ElseIf remIOnud.Value >= 750 And remIOnud.Value < 1000 Then
                 iPollValue = 500
-            ElseIf remIOnud.Value >= 1000 And remIOnud.Value < 1049 Then
+            ElseIf remIOnud.Value >= 1000 And remIOnud.Value < 1499 Then
                 iPollValue = 2000
             ElseIf remIOnud.Value >= 1500 And remIOnud.Value < 2000 Then
                 iPollValue = 1000

@@ -220,6 +220,8 @@ Public Class PgNetworkFormation
 
             frmMain.showSuccess()
         Catch ex As Exception
+            frmMain.showError()
+            frmMain.CommsErr(ex.Message, "DX80 UCT ERROR")
         End Try
     End Sub
     Public Function getSiteSurveyResults(ByVal node_number As Integer) As Boolean
@@ -246,7 +248,7 @@ Public Class PgNetworkFormation
         ' the bar.
         For index = 1 To 20
             Thread.Sleep(1000)
-            If (frmMain.progress_bar.Value + 14) > 100 Then
+            If (frmMain.progress_bar.Value + 5) > 100 Then
                 frmMain.progress_bar.Value = 100
             Else
                 frmMain.progress_bar.Value += 5

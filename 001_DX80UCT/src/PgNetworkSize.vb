@@ -161,11 +161,20 @@ Public Class PgNetworkSize
 
             If received.isValid Then
                 ' The four hex digits from offset 6 of the reply are the register value, so "001F"
-                ' gives 31. A value above 31 would be outside the box's range.
+                ' gives 31. A value above 31 is outside the box's range and is reported as an error.
                 netSize = Int("&H" + received.rxMessage.Substring(6, 4))
-                nudNetworkSize.Value = netSize
+                Try
+                    nudNetworkSize.Value = netSize
+                Catch ex As Exception
+                    frmMain.isCommunicating = False
+                    frmMain.getRegFlag = False
+                    frmMain.showError()
+                    frmMain.CommsErr(ex.Message, "DX80 UCT ERROR")
+                    Exit Sub
+                End Try
             Else
                 frmMain.isCommunicating = False
+                frmMain.getRegFlag = False
                 frmMain.showError()
                 frmMain.CommsErr("Device: Gateway is not responding.", "DX80 UCT ERROR")
                 Exit Sub
@@ -173,6 +182,7 @@ Public Class PgNetworkSize
 
 
         frmMain.isCommunicating = False
+        frmMain.getRegFlag = False
         frmMain.showSuccess()
     End Sub
 
@@ -327,6 +337,9 @@ Public Class PgNetworkSize
                 Exit Sub
             End If
 
+        Else
+            frmMain.clearDisplay()
+            Exit Sub
         End If
 
         frmMain.showSuccess()

@@ -382,8 +382,8 @@ Public Class PgPollingConfig
                     Return
                 End If
                 frmMain.progress_bar.Value = 100
+                frmMain.showSuccess()
             End If
-            frmMain.showSuccess()
         End If
 
     End Sub

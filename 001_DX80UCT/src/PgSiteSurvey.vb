@@ -120,8 +120,11 @@ Public Class PgSiteSurvey
         response = frmMain.txrx(command, My.Settings.txrxRetryCount, False, False, "")
         If response.isValid = False Then
             ' _start_ss is cleared on either outcome, so the start command is sent only once per
-            ' press.
+            ' press. A failed start also ends the polling and resets the button.
             _start_ss = False
+            _get_ss = False
+            btnStartSiteSurvey.lblText.Text = "Start"
+            cbSiteSurveyDev.Enabled = True
             btnStartSiteSurvey.Enabled = True
             frmMain.CommsErr("Device: " + cbSiteSurveyDev.Text + " is not responding.", "DX80 UCT ERROR")
             frmMain.showError()
@@ -229,6 +232,11 @@ Public Class PgSiteSurvey
             If Me.Visible = False Then
                 btnStartSiteSurvey.lblText.Text = "Start"
                 cbSiteSurveyDev.Enabled = True
+                ' A running survey is stopped in the device too.
+                If _get_ss And Not _is_busy Then
+                    _get_ss = False
+                    end_site_survey()
+                End If
                 _get_ss = False
                 _end_ss = True
             Else
@@ -253,6 +261,7 @@ Public Class PgSiteSurvey
                 End If
             End If
         Catch ex As Exception
+            _is_busy = False
             frmMain.CommsErr(ex.Message, "DX80 UCT ERROR")
         End Try
         Application.DoEvents()

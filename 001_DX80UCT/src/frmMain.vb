@@ -347,8 +347,9 @@ Partial Public Class frmMain
                 Return msg
             End If
         Else
+            ' Another transfer is still running, so nothing was sent or received.
             gBusyComms = False
-            msg.isValid = True
+            msg.isValid = False
             Return msg
 
         End If
@@ -964,8 +965,10 @@ Partial Public Class frmMain
                 Exit For
             End If
         Next
-        ' Set the overall status.
-        gValidCom = Not bPortFailed
+        gInitializationFlag = False
+        ' Set the overall status. A device answered only if the loop left early, at the port that
+        ' answered.
+        gValidCom = Not bPortFailed And i < nPorts
 
         If bPortFailed = True Then
             bPortFailed = False
@@ -1312,7 +1315,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub mnuMain_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles mnuMain.Enter
+    Private Sub mnuMain_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles mnuMain.ItemClicked
         CommsErr("hellow")
     End Sub
 
@@ -1356,9 +1359,9 @@ Partial Public Class frmMain
                 ' MODBUS_TIMEOUT times four, which is 32000 ms with the default 8000.
                 stream.ReadTimeout = MODBUS_TIMEOUT * 4
 
-                stream.Read(tcpBuffer, 0, client.ReceiveBufferSize)
+                Dim nRead As Integer = stream.Read(tcpBuffer, 0, client.ReceiveBufferSize)
 
-                rxBuffer = System.Text.Encoding.ASCII.GetString(tcpBuffer)
+                rxBuffer = System.Text.Encoding.ASCII.GetString(tcpBuffer, 0, nRead)
 
 
                 If rxBuffer = "" Then
@@ -1481,11 +1484,11 @@ Partial Public Class frmMain
                     ' A build type other than "32" or "64" opens no download, but the form still
                     ' closes.
                     If BUILD_BIT_TYPE = "32" Then
-                        OpenAddress("http://downloads.uct-updates.example/intradoc-cgi/nph-idc_cgi.exe?IdcService=GET_FILE&dDocName=81398-1&RevisionSelectionMethod=Latest&Rendition=web")
+                        OpenAddress("https://downloads.uct-updates.example/intradoc-cgi/nph-idc_cgi.exe?IdcService=GET_FILE&dDocName=81398-1&RevisionSelectionMethod=Latest&Rendition=web")
                         MsgBox("This program will need to close while the new file is downloaded and installed.")
 
                     ElseIf BUILD_BIT_TYPE = "64" Then
-                        OpenAddress("http://downloads.uct-updates.example/intradoc-cgi/nph-idc_cgi.exe?IdcService=GET_FILE&dDocName=81398-2&RevisionSelectionMethod=Latest&Rendition=web")
+                        OpenAddress("https://downloads.uct-updates.example/intradoc-cgi/nph-idc_cgi.exe?IdcService=GET_FILE&dDocName=81398-2&RevisionSelectionMethod=Latest&Rendition=web")
                         MsgBox("This program will need to close while the new file is downloaded and installed.")
                     End If
                     My.Settings.dontShowUpdates = updateForm.showAgain 'needed to set this again

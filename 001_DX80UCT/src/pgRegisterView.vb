@@ -215,13 +215,13 @@ Public Class PgRegisterView
             Dim fTestList() As System.IO.FileInfo = fTest.GetFiles
             Dim fTarget As String
             Dim bNewerFileExists As Boolean
-            ' A file is copied unless a file with the same full path in the target list is at
-            ' least as new.
+            ' A file is copied unless a file with the same name in the target list is at least as
+            ' new.
             For Each fTry As IO.FileInfo In fDestList
                 fTarget = libSXI.SXI.DX80.clsDeviceMonitorPreset.PresetsDirectory & "\" & fTry.Name
                 bNewerFileExists = True
                 For Each fExisting As IO.FileInfo In fTestList
-                    If fExisting.FullName.ToLower = fTry.FullName.ToLower Then
+                    If fExisting.Name.ToLower = fTry.Name.ToLower Then
                         If fTry.CreationTime <= fExisting.CreationTime Then
                             bNewerFileExists = False
                             Exit For
@@ -230,9 +230,8 @@ Public Class PgRegisterView
                 Next fExisting
                 Try
                     If bNewerFileExists Then
-                        ' File.Copy does not overwrite. An existing target makes it throw, and the
-                        ' empty Catch leaves that file in place.
-                        System.IO.File.Copy(fTry.FullName, fTarget)
+                        ' An older file of the same name is overwritten.
+                        System.IO.File.Copy(fTry.FullName, fTarget, True)
                     End If
                 Catch
                 End Try
@@ -257,9 +256,8 @@ Public Class PgRegisterView
                     bCanCopy = False
                 End If
                 If bCanCopy Then
-                    ' Copy does not overwrite here either. An existing target throws, and the
-                    ' outer Catch then ends both passes.
-                    System.IO.File.Copy(sourcePath, targetPath)
+                    ' An older target is overwritten.
+                    System.IO.File.Copy(sourcePath, targetPath, True)
                 End If
             Next
         Catch

@@ -217,8 +217,16 @@ Public Class PgSettings
             msg = ex.Message
         End Try
 
-        frmMain.COMport.PortName = Me.ComPortsBox.Text
-        frmMain.COMport.BaudRate = CInt(Me.BaudRateBox.SelectedItem)
+        ' With no port or baud rate chosen the port refuses the setting, and nothing is connected.
+        Try
+            frmMain.COMport.PortName = Me.ComPortsBox.Text
+            frmMain.COMport.BaudRate = CInt(Me.BaudRateBox.SelectedItem)
+        Catch err As Exception
+            frmMain.validCommunication = False
+            frmMain.showError()
+            frmMain.CommsErr(err.Message, "DX80 UCT ERROR")
+            Exit Sub
+        End Try
 
         ' Index order follows parity_box items: ODD, EVEN, NONE. With no selection, the port keeps
         ' its previous parity.

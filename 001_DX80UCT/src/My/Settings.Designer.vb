@@ -148,7 +148,7 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://www.uct-updates.example/software_version/uct.xml")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.uct-updates.example/software_version/uct.xml")>  _
         Public ReadOnly Property UpdateVersionUrl() As String
             Get
                 Return CType(Me("UpdateVersionUrl"),String)
