@@ -1359,9 +1359,9 @@ Partial Public Class frmMain
                 ' MODBUS_TIMEOUT times four, which is 32000 ms with the default 8000.
                 stream.ReadTimeout = MODBUS_TIMEOUT * 4
 
-                Dim nRead As Integer = stream.Read(tcpBuffer, 0, client.ReceiveBufferSize)
+                stream.Read(tcpBuffer, 0, client.ReceiveBufferSize)
 
-                rxBuffer = System.Text.Encoding.ASCII.GetString(tcpBuffer, 0, nRead)
+                rxBuffer = System.Text.Encoding.ASCII.GetString(tcpBuffer)
 
 
                 If rxBuffer = "" Then

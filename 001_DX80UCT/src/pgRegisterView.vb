@@ -755,9 +755,10 @@ Public Class PgRegisterView
 
         Finally
             get_monitoring_flag = False
-            cmdGaugeGet.Enabled = True
-            SendWriteRegsButton.Enabled = True
-            cmdGaugeSettings.Enabled = True
+            ' Automatic polling keeps Get and Write off, and only the custom preset has Gauge Setup.
+            cmdGaugeGet.Enabled = poll_one_time.Checked
+            SendWriteRegsButton.Enabled = poll_one_time.Checked
+            cmdGaugeSettings.Enabled = (cboGaugePreset.SelectedIndex = 0)
         End Try
     End Sub
 
