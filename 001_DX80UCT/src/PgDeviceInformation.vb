@@ -37,7 +37,8 @@ Public Class PgDeviceInformation
         sender.BackColor = Color.DimGray
         sender.ForeColor = Color.LightYellow
         ' The whole page stays disabled while the synchronous exchange runs, so further clicks
-        ' cannot start a second request. It is enabled again even when a handler exits early or throws.
+        ' cannot start a second request. It is enabled again even when a handler exits early or
+        ' throws.
         Me.Enabled = False
         Try
             If pb.Name = btnFactoryInfo.Name Then

@@ -192,11 +192,9 @@ Public Class PgHeartbeatConfig
             gGWInterval = Hibyte + Lobyte
 
             ' Setting a different Value raises nudHeartbeatInterval_ValueChanged, which reads the
-            ' TDMA setting again and rewrites gwHeartbeatInterval.Text. The next line then
-            ' replaces that text with the device value.
+            ' TDMA setting again and rewrites gwHeartbeatInterval.Text. The device value replaces
+            ' that text once the misses below are set.
             nudHeartbeatInterval.Value = CDec(gNodeInterval * 0.0625)
-            ' The gateway value is shown in seconds, doubled. Example: 116 * 0.0625 * 2 = 14.5.
-            gwHeartbeatInterval.Text = (gGWInterval * 0.0625 * 2.0).ToString()
             If nudHeartbeatInterval.Value >= 5 Then
                 gFudgeFactor = 16
             Else
@@ -212,7 +210,7 @@ Public Class PgHeartbeatConfig
             Catch ex As Exception
                 nudNumMisses.Value = CDec(0.00)
             End Try
-            ' The device value is shown again, since the misses change rewrote it from the controls.
+            ' The gateway value is shown in seconds, doubled. Example: 116 * 0.0625 * 2 = 14.5.
             gwHeartbeatInterval.Text = (gGWInterval * 0.0625 * 2.0).ToString()
             frmMain.showSuccess()
         End If

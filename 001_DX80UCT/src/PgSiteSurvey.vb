@@ -232,7 +232,8 @@ Public Class PgSiteSurvey
             If Me.Visible = False Then
                 btnStartSiteSurvey.lblText.Text = "Start"
                 cbSiteSurveyDev.Enabled = True
-                ' A running survey is stopped in the device too.
+                ' A running survey is stopped in the device too. The flag is cleared first, so a
+                ' tick that runs during the stop does not send it again.
                 If _get_ss And Not _is_busy Then
                     _get_ss = False
                     end_site_survey()

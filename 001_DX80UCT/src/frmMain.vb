@@ -965,6 +965,7 @@ Partial Public Class frmMain
                 Exit For
             End If
         Next
+        ' Detection is over, also when no port could be probed.
         gInitializationFlag = False
         ' Set the overall status. A device answered only if the loop left early, at the port that
         ' answered.
