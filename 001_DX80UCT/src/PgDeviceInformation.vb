@@ -2,7 +2,6 @@ Imports System.Threading
 
 Public Class PgDeviceInformation
 
-    Inherits System.Windows.Forms.UserControl
     ''' <summary>
     ''' This is a shared buffer for building one field at a time. It must be cleared before each
     ''' field is read.

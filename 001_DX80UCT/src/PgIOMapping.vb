@@ -1,6 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class PgIOMapping
-    Inherits System.Windows.Forms.UserControl
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer

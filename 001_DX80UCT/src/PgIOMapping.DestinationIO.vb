@@ -1,5 +1,4 @@
 Partial Public Class PgIOMapping
-    Inherits System.Windows.Forms.UserControl
 
     'Private Global Variables
 

@@ -1,5 +1,4 @@
 Partial Public Class PgIOMapping
-    Inherits System.Windows.Forms.UserControl
 
     ''' <summary>
     ''' Reconfigures the default, null and span inputs of the entry at global_current_index. That

@@ -1,5 +1,4 @@
 Partial Class PgIOMapping
-    Inherits System.Windows.Forms.UserControl
 
     '  Purpose:    Sets the source units string for the current item.
     Private Sub set_source_units(ByVal data_num As Int32)

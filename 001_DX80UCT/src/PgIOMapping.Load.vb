@@ -1,7 +1,6 @@
 Imports System.Windows.Forms
 
 Partial Public Class PgIOMapping
-    Inherits System.Windows.Forms.UserControl
 
     ''' <summary>
     ''' This fills all per-row lists, so anything that indexes them must run after it.

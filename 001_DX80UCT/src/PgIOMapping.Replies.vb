@@ -1,5 +1,4 @@
 Partial Public Class PgIOMapping
-    Inherits System.Windows.Forms.UserControl
 
     'private array lists accessible within the class
 

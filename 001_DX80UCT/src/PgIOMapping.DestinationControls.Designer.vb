@@ -1,5 +1,4 @@
 Partial Class PgIOMapping
-    Inherits System.Windows.Forms.UserControl
 
     Friend WithEvents lblSourceUnits3 As System.Windows.Forms.Label
     Friend WithEvents lblSourceDevNum7 As System.Windows.Forms.Label

@@ -1,7 +1,6 @@
 Imports libGauges
 
 Partial Public Class PgIOMapping
-    Inherits System.Windows.Forms.UserControl
 
 #Region "IO_list stuff - needs a home"
 

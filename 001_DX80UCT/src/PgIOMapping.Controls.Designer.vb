@@ -1,5 +1,4 @@
 Partial Class PgIOMapping
-    Inherits System.Windows.Forms.UserControl
 
     Friend WithEvents Panel25 As System.Windows.Forms.Panel
     Friend WithEvents Panel26 As System.Windows.Forms.Panel
