@@ -15,7 +15,6 @@ Public Class PgDeviceHealthConfig
 
 #Region "Reference to form buttons"
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim TxRetryCount As Integer = 0
         Dim hButton As New HighlightButton
 
         hButton = sender.Parent

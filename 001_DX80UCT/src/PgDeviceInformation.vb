@@ -27,7 +27,6 @@ Public Class PgDeviceInformation
 
     End Sub
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim navgroup As Integer = 0
         Dim pb = New HighlightButton()
         ' The click comes from the inner lblText label. Its parent HighlightButton is compared by
         ' Name to choose the action.

@@ -23,7 +23,6 @@ Public Class PgHeartbeatConfig
     '----------------- Button Click Event Handlers ------------------------
     '----------------------------------------------------------------------
     Private Sub buttonClick(ByVal sender As System.Windows.Forms.Label, ByVal e As System.EventArgs)
-        Dim i As Integer = 0
         Dim btn As New HighlightButton
         btn = sender.Parent
         sender.BackColor = Color.DimGray

@@ -25,8 +25,6 @@ Partial Public Class PgIOMapping
             Return
         End If
 
-        Dim new_val As String = ""
-        Dim old_val As String = ""
 
         Try
 

@@ -6,7 +6,7 @@ Partial Public Class PgIOMapping
         ' The link prefix is the slave ID in two hex digits, then 64, then the device address.
         Dim msgstring As String = Hex(frmMain.GetSettingsPage.DX80_SLAVE_ID.Value).PadLeft(2, "0") & "64"
         Dim dest_id As String = ""
-        Dim setonstring, setoffstring As String
+        Dim setonstring As String
         Dim spanstring As String
         Dim contorlstr As String
         Dim dest_index As Integer
@@ -14,8 +14,8 @@ Partial Public Class PgIOMapping
         setonstring = ""
         spanstring = ""
         contorlstr = ""
-        Dim val, span, df_val As Short
-        Dim uval, uspan, udf_val As UShort
+        Dim val As Short
+        Dim uval As UShort
         Dim val_str, span_str, messagestr As String
         Dim high, low As String
         Dim highbyte, lowbyte As String

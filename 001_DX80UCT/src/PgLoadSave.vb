@@ -30,7 +30,6 @@ Public Class PgLoadSave
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
 
         Dim lBtn As New HighlightButton
-        Dim localcount As Integer = 0
 
         ' The handlers are attached to each button's inner label, so the button is the label's
         ' parent and is matched by Name.
@@ -213,7 +212,6 @@ Public Class PgLoadSave
     Function getDevicePN(ByVal lDoc As System.Xml.XmlDocument) As String
 
         Dim localcount As Integer = 0
-        Dim localocunt As Integer = 0
         Dim retStr As String = ""
         Dim ndNumBuf As String
         Dim cnt As Integer = 0
@@ -502,7 +500,6 @@ done_loading_649:
         Dim cnt As Integer = 0
         Dim cnt2 As Integer = 0
         Dim retStr As String = ""
-        Dim startTime As DateTime = Now
         Dim msg As New Message
 
         frmMain.showSending()
@@ -680,7 +677,6 @@ done_loading_649:
             updateProgressBar(1)
         Next
 
-        Dim timeTaken As TimeSpan = Now.Subtract(startTime)
         frmMain.progress_bar.Maximum = 100
 
         If Not doSave() Then Exit Sub
@@ -817,9 +813,7 @@ done_loading_649:
         Dim cnt As Integer = 0
         Dim cnt2 As Integer = 0
         Dim retStr As String = ""
-        Dim startTime As DateTime = Now
         Dim msg As New Message
-        Dim tempInt As Integer = 0
 
         frmMain.showSending()
 

@@ -112,7 +112,6 @@ Public Class PgMasterMode
     ''' </summary>
     Private Sub buttonClick(sender As Label, e As EventArgs)
 
-        Dim iLock As Integer = 0
 
         Dim sentBy As New HighlightButton
         sentBy = sender.Parent

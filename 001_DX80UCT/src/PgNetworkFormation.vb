@@ -127,11 +127,8 @@ Public Class PgNetworkFormation
     End Sub
     Public Function add_tree_nodes(ByVal get_sig_q As Boolean) As Boolean
         Dim dx80device As TreeListViewItem = Nothing
-        Dim dx80signalquality As TreeListViewItem = Nothing
         Dim index As Integer = 0
-        Dim index_2 As Integer = 0
         Dim gateway_device As TreeListViewItem
-        Dim parent_counter As Integer = 0
 
         Try
             tlvNetwork.Items.Clear()

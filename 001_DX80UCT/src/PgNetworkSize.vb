@@ -15,7 +15,6 @@ Public Class PgNetworkSize
     End Sub
 
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim x As Integer = 0
         Dim button As New HighlightButton
 
         button = sender.Parent

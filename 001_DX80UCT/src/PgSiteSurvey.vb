@@ -57,7 +57,6 @@ Public Class PgSiteSurvey
     End Sub
 
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim line_no As Integer = 0
         Dim btn As New HighlightButton
         ' Clicks arrive from the inner label, so the owning button is found through its parent.
         btn = CType(sender.Parent, HighlightButton)

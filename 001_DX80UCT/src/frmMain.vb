@@ -3,7 +3,6 @@ Option Explicit On
 Imports Microsoft.VisualBasic
 Imports System.Timers
 Imports System.Windows.Forms
-Imports sxi_lib
 Imports System.Threading
 Imports libsxi
 Imports System.Runtime.InteropServices.Marshal
@@ -1331,7 +1330,6 @@ Partial Public Class frmMain
         ' The VB array bound is the upper index, so this holds ReceiveBufferSize + 1 bytes.
         Dim tcpBuffer(client.ReceiveBufferSize) As Byte
         Dim rxData As String = ""
-        Dim txrxOPT As String = ""
         Dim tmpSplit() As String
         Dim rxCMD As String = ""
         Dim stream As System.Net.Sockets.NetworkStream
@@ -1339,8 +1337,6 @@ Partial Public Class frmMain
         Dim ip As Integer = 0
         Dim qfull As Integer = 0
         Dim timeOut As Integer = 0
-        Dim tagName As String = ""
-        Dim tmpReadVal As String = ""
         Dim rxMBRaw As Byte()
 
 
@@ -1374,7 +1370,6 @@ Partial Public Class frmMain
                     If rxCMD.Substring(0, 3) = "IPC" Then
                         ip = ip + 1
                     ElseIf rxCMD.Substring(0, 3) = "RSP" Then
-                        Dim nModbusError As Integer = 0
                         If rxCMD.Substring(3, 4) = "0007" Then
                         End If
                         rxData = tmpSplit(1)
@@ -1416,12 +1411,6 @@ Partial Public Class frmMain
 
     Public Function ascii_Display(ByVal Buffer As String, Optional ByVal bLog As Boolean = False) As Boolean
 
-        Dim sLogFile As String = ""
-        Dim sResponse As String = ""
-        Dim baAsciiMessage() As Byte = Nothing
-        Dim bOffset As UInt16 = 0
-        Dim sRxBuffer As String = ""
-        Dim retValue As String = ""
         Try
 
             Return True

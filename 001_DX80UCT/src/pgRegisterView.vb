@@ -75,7 +75,6 @@ Public Class PgRegisterView
     End Sub
 
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim xxx As Integer = 0
         Dim btn As New HighlightButton
         btn = sender.Parent
 
@@ -111,7 +110,6 @@ Public Class PgRegisterView
     Private Sub btnSendPollingInfo_Click()
 
         Dim wasAutoStart As Boolean
-        Dim xxxx As New CheckBox
         Dim xxx As String = ""
         Dim i As Integer = 0
 
