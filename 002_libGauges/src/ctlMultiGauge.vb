@@ -68,53 +68,53 @@ Public Class ctlMultiGauge
     End Enum
 
 
-    Private WithEvents Lbl1 As Windows.Forms.Label
+    Private WithEvents _GaugeLabelMid1 As Windows.Forms.Label
     Public Property GaugeLabelMid1() As Windows.Forms.Label
         Get
-            Return Lbl1
+            Return _GaugeLabelMid1
         End Get
         Set(ByVal Value As Windows.Forms.Label)
-            Lbl1 = Value
+            _GaugeLabelMid1 = Value
         End Set
     End Property
 
-    Private WithEvents Lbl2 As Windows.Forms.Label
+    Private WithEvents _GaugeLabelMid2 As Windows.Forms.Label
     Public Property GaugeLabelMid2() As Windows.Forms.Label
         Get
-            Return Lbl2
+            Return _GaugeLabelMid2
         End Get
         Set(ByVal Value As Windows.Forms.Label)
-            Lbl2 = Value
+            _GaugeLabelMid2 = Value
         End Set
     End Property
 
-    Private WithEvents Lbl3 As Windows.Forms.Label
+    Private WithEvents _GaugeLabelLeft As Windows.Forms.Label
     Public Property GaugeLabelLeft() As Windows.Forms.Label
         Get
-            Return Lbl3
+            Return _GaugeLabelLeft
         End Get
         Set(ByVal Value As Windows.Forms.Label)
-            Lbl3 = Value
+            _GaugeLabelLeft = Value
         End Set
     End Property
 
-    Private WithEvents Lbl4 As Windows.Forms.Label
+    Private WithEvents _GaugeLabelRight As Windows.Forms.Label
     Public Property GaugeLabelRight() As Windows.Forms.Label
         Get
-            Return Lbl4
+            Return _GaugeLabelRight
         End Get
         Set(ByVal Value As Windows.Forms.Label)
-            Lbl4 = Value
+            _GaugeLabelRight = Value
         End Set
     End Property
 
-    Private WithEvents Lbl5 As Windows.Forms.Label
+    Private WithEvents _GaugeLabelMidLeft As Windows.Forms.Label
     Public Property GaugeLabelMidLeft() As Windows.Forms.Label
         Get
-            Return Lbl5
+            Return _GaugeLabelMidLeft
         End Get
         Set(ByVal Value As Windows.Forms.Label)
-            Lbl5 = Value
+            _GaugeLabelMidLeft = Value
         End Set
     End Property
 
@@ -196,21 +196,21 @@ Public Class ctlMultiGauge
                         clrText = Color.Black
                         pntLocation = New Point(76, 127)
                         sizNew = New Size(66, 17)
-                        Lbl1 = Lbl
+                        _GaugeLabelMid1 = Lbl
                     Case 2
                         pntLocation = New Point(55, 146)
                         sizNew = New Size(108, 18)
-                        Lbl2 = Lbl
+                        _GaugeLabelMid2 = Lbl
                     Case 3
-                        Lbl3 = Lbl
+                        _GaugeLabelLeft = Lbl
                     Case 4
                         pntLocation = New Point(130, 0)
-                        Lbl4 = Lbl
+                        _GaugeLabelRight = Lbl
                     Case 5
                         clrText = Color.Black
                         pntLocation = New Point(38, 127)
                         sizNew = New Size(62, 27)
-                        Lbl5 = Lbl
+                        _GaugeLabelMidLeft = Lbl
 
                 End Select
 
@@ -234,24 +234,24 @@ Public Class ctlMultiGauge
             Me.Controls.Add(_Dial)
             Me.Controls.Add(_OnOff)
             Me.Controls.Add(_Therm)
-            Me.Controls.Add(Lbl1)
-            Me.Controls.Add(Lbl2)
-            Me.Controls.Add(Lbl3)
-            Me.Controls.Add(Lbl4)
-            Me.Controls.Add(Lbl5)
+            Me.Controls.Add(_GaugeLabelMid1)
+            Me.Controls.Add(_GaugeLabelMid2)
+            Me.Controls.Add(_GaugeLabelLeft)
+            Me.Controls.Add(_GaugeLabelRight)
+            Me.Controls.Add(_GaugeLabelMidLeft)
 
             '==> REARRANGE ZINDEXES OF LABELS (READD HIGHEST MEMBERS)
-            Lbl1.BringToFront()
-            Lbl2.BringToFront()
-            Lbl3.BringToFront()
-            Lbl4.BringToFront()
-            Lbl5.BringToFront()
+            _GaugeLabelMid1.BringToFront()
+            _GaugeLabelMid2.BringToFront()
+            _GaugeLabelLeft.BringToFront()
+            _GaugeLabelRight.BringToFront()
+            _GaugeLabelMidLeft.BringToFront()
 
             ' Hide the Left, Right and Lower Right text nodes
             'TURN ON ONLY THOSE WHO ARE USED!!
-            Lbl3.Visible = False
-            Lbl4.Visible = False
-            Lbl5.Visible = False
+            _GaugeLabelLeft.Visible = False
+            _GaugeLabelRight.Visible = False
+            _GaugeLabelMidLeft.Visible = False
 
 
         Finally
@@ -392,14 +392,14 @@ Public Class ctlMultiGauge
     Default Public ReadOnly Property Labels(ByVal InLbl As GaugeLabels) As Label
         Get
             Labels = Nothing
-            ' The mapping is not by enum number: LeftMiddle is Lbl5 and UpperLeft is Lbl3. Keep it
-            ' in step with the label creation loop.
+            ' The mapping is not by enum number: LeftMiddle is the fifth label created and UpperLeft
+            ' the third. Keep it in step with the label creation loop.
             Select Case InLbl
-                Case GaugeLabels.Middle : Labels = Lbl1
-                Case GaugeLabels.LowerMiddle : Labels = Lbl2
-                Case GaugeLabels.LeftMiddle : Labels = Lbl5
-                Case GaugeLabels.UpperRight : Labels = Lbl4
-                Case GaugeLabels.UpperLeft : Labels = Lbl3
+                Case GaugeLabels.Middle : Labels = _GaugeLabelMid1
+                Case GaugeLabels.LowerMiddle : Labels = _GaugeLabelMid2
+                Case GaugeLabels.LeftMiddle : Labels = _GaugeLabelMidLeft
+                Case GaugeLabels.UpperRight : Labels = _GaugeLabelRight
+                Case GaugeLabels.UpperLeft : Labels = _GaugeLabelLeft
             End Select
         End Get
     End Property
@@ -558,34 +558,23 @@ Public Class ctlMultiGauge
 
     ' Set the thermometer liquid color from the animated value
     Public Sub CheckThermColor()
-        Dim perpgraphThermOne As PerpetuumSoft.Widgets.AdvancedTank
-        Dim dHalf As Double
         Dim iR, iB As Integer
 
         ' Any exception while recoloring is swallowed, leaving the previous liquid color.
         Try
             If Not _Therm Is Nothing Then
-                perpgraphThermOne = _Therm
-
-                dHalf = (perpgraphThermOne.Minimum + perpgraphThermOne.Maximum) / 2
-                iR = 255
-                iB = 255
-
                 '***************************************************************
                 '**  HERE WAS WHERE SCALE WAS INVERTED TO MAKE SURE CHANGE
-                iR = GetClrVal(perpgraphThermOne.Minimum, perpgraphThermOne.Maximum, fAnimVal, False)
-                iB = GetClrVal(perpgraphThermOne.Minimum, perpgraphThermOne.Maximum, fAnimVal, True)
+                iR = GetClrVal(_Therm.Minimum, _Therm.Maximum, fAnimVal, False)
+                iB = GetClrVal(_Therm.Minimum, _Therm.Maximum, fAnimVal, True)
 
                 'MAKE SURE THAT R, B, G ARE GREATER THAN 0 OR LESS THAN 255
-                If fAnimVal < dHalf Then
-                ElseIf fAnimVal > dHalf Then
-                End If
                 ' Values outside Minimum..Maximum give shares below 0 or above 255. Those are
                 ' pinned here before Color.FromArgb, which would otherwise throw.
                 CheckColorRange(iR)
                 CheckColorRange(iB)
 
-                perpgraphThermOne.LiquidColor = Color.FromArgb(255, iR, 0, iB)
+                _Therm.LiquidColor = Color.FromArgb(255, iR, 0, iB)
             End If
 
         Catch ex As Exception
@@ -636,7 +625,6 @@ Public Class ctlMultiGauge
 
         ' Check Dial first
         Dim gDial As ctlGauge.AGauge = _Dial.Gauge
-        Dim tTherm As PerpetuumSoft.Widgets.AdvancedTank
 
         '***************************************************************
         '** ONLY ASSIGN MINIMUM TO ANIMATED VALUE IF LESS THAN ANIMATED MINIMUM
@@ -656,17 +644,13 @@ Public Class ctlMultiGauge
 
         '****************************************
         '** THERMOMETER ANIMATED VALUE WITHIN RANGE
-        tTherm = _Therm
-
         'Check Thermometer Min
-        If fAnimVal < tTherm.Minimum Then fAnimVal = tTherm.Minimum
-        If fAnimVal > tTherm.Maximum Then fAnimVal = tTherm.Maximum
+        If fAnimVal < _Therm.Minimum Then fAnimVal = _Therm.Minimum
+        If fAnimVal > _Therm.Maximum Then fAnimVal = _Therm.Maximum
 
         'Check Thermometer MAX
-        If fVal < tTherm.Minimum Then fVal = tTherm.Minimum
-        If fVal > tTherm.Maximum Then fVal = tTherm.Maximum
-
-        tTherm = Nothing
+        If fVal < _Therm.Minimum Then fVal = _Therm.Minimum
+        If fVal > _Therm.Maximum Then fVal = _Therm.Maximum
 
     End Sub
 
@@ -747,11 +731,11 @@ Public Class ctlMultiGauge
             If Not _OnOff Is Nothing Then _OnOff.Dispose()
             If Not _Therm Is Nothing Then _Therm.Dispose()
 
-            If Not Lbl1 Is Nothing Then Lbl1.Dispose()
-            If Not Lbl2 Is Nothing Then Lbl2.Dispose()
-            If Not Lbl3 Is Nothing Then Lbl3.Dispose()
-            If Not Lbl4 Is Nothing Then Lbl4.Dispose()
-            If Not Lbl5 Is Nothing Then Lbl5.Dispose()
+            If Not _GaugeLabelMid1 Is Nothing Then _GaugeLabelMid1.Dispose()
+            If Not _GaugeLabelMid2 Is Nothing Then _GaugeLabelMid2.Dispose()
+            If Not _GaugeLabelLeft Is Nothing Then _GaugeLabelLeft.Dispose()
+            If Not _GaugeLabelRight Is Nothing Then _GaugeLabelRight.Dispose()
+            If Not _GaugeLabelMidLeft Is Nothing Then _GaugeLabelMidLeft.Dispose()
 
         Catch
         End Try

@@ -28,9 +28,7 @@ Public Class ctlOnOff
             ' At offset 3, a 61-pixel circle leaves 3 px of margin at the top and left and 6 px at
             ' the bottom and right of the 70x70 container.
             .Size = New Size(61, 61)
-            .Anchor = CType((((AnchorStyles.Top Or AnchorStyles.Bottom) _
-                        Or AnchorStyles.Left) _
-                        Or AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+            .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
 
         End With
         With Shp1
