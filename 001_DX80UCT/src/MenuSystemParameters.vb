@@ -24,7 +24,7 @@ Public Class MenuSystemParameters
 
         'add a blank one for correct spacing later
         'get rid of a blank one from the designer tha corrects the size of table
-        Dim jk As New Label
+        Dim tlbl As New Label
         ' Columns 0 to 3 get one label each. The designer table has 5 columns, so the last cell
         ' stays empty.
         For i = 0 To 3
@@ -32,30 +32,30 @@ Public Class MenuSystemParameters
         Next
 
         For i = 0 To 3
-            jk = CType(rwMapsMenuTbl.GetControlFromPosition(i, 0), Label)
-            jk.BackColor = Color.DimGray
-            jk.ForeColor = Color.LightYellow
-            jk.UseCompatibleTextRendering = True
-            jk.Font = DroidFont.GetInstance(11, FontStyle.Regular)
-            jk.Margin = New Padding(0, 0, 0, 0)
-            jk.TextAlign = ContentAlignment.MiddleCenter
-            jk.AutoSize = True
+            tlbl = CType(rwMapsMenuTbl.GetControlFromPosition(i, 0), Label)
+            tlbl.BackColor = Color.DimGray
+            tlbl.ForeColor = Color.LightYellow
+            tlbl.UseCompatibleTextRendering = True
+            tlbl.Font = DroidFont.GetInstance(11, FontStyle.Regular)
+            tlbl.Margin = New Padding(0, 0, 0, 0)
+            tlbl.TextAlign = ContentAlignment.MiddleCenter
+            tlbl.AutoSize = True
             ' The tag is the page index passed to load_page, so the label order must match the
             ' order pages are added in RWMaps_Load.
-            jk.Tag = i
+            tlbl.Tag = i
             If i = 0 Then
-                jk.Text = " network "
+                tlbl.Text = " network "
             ElseIf i = 1 Then
-                jk.Text = " polling configuration "
+                tlbl.Text = " polling configuration "
             ElseIf i = 2 Then
-                jk.Text = " heartbeat configuration "
+                tlbl.Text = " heartbeat configuration "
             ElseIf i = 3 Then
-                jk.Text = " device health configuration "
+                tlbl.Text = " device health configuration "
             End If
-            jk.Dock = DockStyle.Fill
-            AddHandler jk.Click, AddressOf subItemClick
-            AddHandler jk.MouseEnter, AddressOf subItemEnter
-            AddHandler jk.MouseLeave, AddressOf subItemLeave
+            tlbl.Dock = DockStyle.Fill
+            AddHandler tlbl.Click, AddressOf subItemClick
+            AddHandler tlbl.MouseEnter, AddressOf subItemEnter
+            AddHandler tlbl.MouseLeave, AddressOf subItemLeave
         Next
 
         ' Selecting the first entry calls load_page, so the pages must already be in rwTable when
@@ -66,18 +66,18 @@ Public Class MenuSystemParameters
     Private Sub subItemClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim i As Integer = 0
-        Dim jk As New Label
+        Dim tlbl As New Label
 
         For i = 0 To rwMapsMenuTbl.ColumnCount - 1
 
             'check empty cell
-            jk = CType(rwMapsMenuTbl.GetControlFromPosition(i, 0), Label)
+            tlbl = CType(rwMapsMenuTbl.GetControlFromPosition(i, 0), Label)
 
-            If Not (jk Is Nothing) Then
-                jk.BackColor = Color.DimGray
-                jk.Font = DroidFont.GetInstance(11, FontStyle.Regular)
-                jk.ForeColor = Color.LightYellow
-                jk.Image = Nothing
+            If Not (tlbl Is Nothing) Then
+                tlbl.BackColor = Color.DimGray
+                tlbl.Font = DroidFont.GetInstance(11, FontStyle.Regular)
+                tlbl.ForeColor = Color.LightYellow
+                tlbl.Image = Nothing
             End If
 
         Next

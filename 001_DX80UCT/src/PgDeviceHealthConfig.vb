@@ -45,27 +45,27 @@ Public Class PgDeviceHealthConfig
             Exit Sub
         End If
 
-        Dim valHa As UInt16
         Dim valPs As UInt16
+        Dim valHe As UInt16
 
         If node_initiated_health_rb.Checked = True Then
-            valHa = 4
-            valPs = 1
+            valPs = 4
+            valHe = 1
         ElseIf gw_initiated_health_ps_on_rb.Checked = True Then
-            valHa = 1
-            valPs = 0
+            valPs = 1
+            valHe = 0
         ElseIf gw_initiated_health_ps_off_rb.Checked = True Then
-            valHa = 0
             valPs = 0
+            valHe = 0
         ElseIf two_sec_node_initiated_health_rb.Checked = True Then
-            valHa = 2
-            valPs = 1
+            valPs = 2
+            valHe = 1
         ElseIf one_sec_node_initiated_health_rb.Checked = True Then
-            valHa = 1
             valPs = 1
+            valHe = 1
         ElseIf rbHB_power_save_off.Checked = True Then
-            valHa = 0
-            valPs = 1
+            valPs = 0
+            valHe = 1
         Else
             ' When no option is checked, nothing is sent and no message is shown.
             Exit Sub
@@ -73,11 +73,11 @@ Public Class PgDeviceHealthConfig
 
         frmMain.showSendingGet()
 
-        Dim hex_happ As String = Hex(valHa).PadLeft(2, "0")
+        Dim hex_psval As String = Hex(valPs).PadLeft(2, "0")
 
         ' Register 1107 is written before 111E. If this write fails, nothing more is sent. If the
         ' second write fails, 1107 already holds the new value while 111E keeps the old one.
-        txrxBuff = Hex(frmMain.GetSettingsPage.DX80_SLAVE_ID.Value).PadLeft(2, "0") + "41" + node + "03001107" + hex_happ
+        txrxBuff = Hex(frmMain.GetSettingsPage.DX80_SLAVE_ID.Value).PadLeft(2, "0") + "41" + node + "03001107" + hex_psval
         txrxBuff = frmMain.appendCRC(txrxBuff)
         If frmMain.txrx(txrxBuff, My.Settings.txrxRetryCount, False, False, "").isValid = False Then
             frmMain.showError()
@@ -85,8 +85,8 @@ Public Class PgDeviceHealthConfig
             Exit Sub
         End If
 
-        Dim hex_psval As String = Hex(valPs).PadLeft(2, "0")
-        txrxBuff = Hex(frmMain.GetSettingsPage.DX80_SLAVE_ID.Value).PadLeft(2, "0") + "41" + node + "0300111E" + hex_psval
+        Dim hex_heval As String = Hex(valHe).PadLeft(2, "0")
+        txrxBuff = Hex(frmMain.GetSettingsPage.DX80_SLAVE_ID.Value).PadLeft(2, "0") + "41" + node + "0300111E" + hex_heval
         txrxBuff = frmMain.appendCRC(txrxBuff)
         If frmMain.txrx(txrxBuff, My.Settings.txrxRetryCount, False, False, "").isValid = False Then
             frmMain.showError()
@@ -117,7 +117,7 @@ Public Class PgDeviceHealthConfig
             frmMain.CommsErr("Device: " + cb_health_params.Text + " is not responding.", "DX80 UCT ERROR")
             Exit Sub
         Else
-            ' _heVal holds register 111E, the value sent as valPs. It stays in a field because
+            ' _heVal holds register 111E, the value sent as valHe. It stays in a field because
             ' updateCheckBoxes pairs it with the second reply. The two hex characters at offset 14
             ' are parsed, so "04" becomes 4.
             _heVal = Int("&H" + newMsg.rxMessage.Substring(14, 2))
@@ -137,7 +137,7 @@ Public Class PgDeviceHealthConfig
     End Sub
 
     Private Sub updateCheckBoxes(ByVal Buffer As String)
-        ' _psVal holds register 1107, the value sent as valHa.
+        ' _psVal holds register 1107, the value sent as valPs.
         _psVal = Int("&H" + Buffer.Substring(14, 2))
 
         node_initiated_health_rb.Checked = False

@@ -8,12 +8,12 @@ Partial Public Class PgIOMapping
         Dim dest_id As String = ""
         Dim setonstring As String
         Dim spanstring As String
-        Dim contorlstr As String
+        Dim controlstr As String
         Dim dest_index As Integer
         counter = 0
         setonstring = ""
         spanstring = ""
-        contorlstr = ""
+        controlstr = ""
         Dim val As Short
         Dim uval As UShort
         Dim val_str, span_str, messagestr As String
@@ -170,10 +170,10 @@ Partial Public Class PgIOMapping
                     Else
                         dest_id = dest_id & Hex(devnum_list(counter - 1).SelectedIndex - 1).PadLeft(2, "0") & "0300"
                     End If
-                    ' contorlstr keeps the prefix without the I/O byte so the second byte write
+                    ' controlstr keeps the prefix without the I/O byte so the second byte write
                     ' can rebuild it.
-                    contorlstr = dest_id
-                    dest_id = contorlstr
+                    controlstr = dest_id
+                    dest_id = controlstr
                     dest_id = dest_id & Hex(io_list(counter - 1).SelectedIndex + 8).PadLeft(2, "0") & "16"
                     ' Both are cleared first, so a value left from an earlier point cannot turn
                     ' this one into "FFFF" below.
@@ -216,7 +216,7 @@ Partial Public Class PgIOMapping
                         frmMain.showError()
                         Exit Sub
                     End If
-                    dest_id = contorlstr
+                    dest_id = controlstr
                     dest_id = dest_id & Hex(io_list(counter - 1).SelectedIndex + 8).PadLeft(2, "0") & "17"
                     dest_id = dest_id + highbyte
                     dest_id = frmMain.appendCRC(dest_id)

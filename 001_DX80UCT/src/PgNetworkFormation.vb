@@ -40,16 +40,16 @@ Public Class PgNetworkFormation
     Private Sub buttonClick(ByVal sender As System.Windows.Forms.Label, ByVal e As System.EventArgs)
         Dim index As Integer = 0
 
-        Dim hightlightbutton As New HighlightButton
+        Dim btn As New HighlightButton
         ' The sender's parent must be a HighlightButton, or the cast throws.
-        hightlightbutton = CType(sender.Parent, HighlightButton)
+        btn = CType(sender.Parent, HighlightButton)
 
         sender.BackColor = Color.DimGray
         sender.ForeColor = Color.LightYellow
 
         Enabled = False
         '*********************************************************************
-        If hightlightbutton.Name = btnQueryNetwork.Name Then
+        If btn.Name = btnQueryNetwork.Name Then
             query_network_button_Click()
         End If
         '*********************************************************************

@@ -1334,7 +1334,7 @@ Partial Public Class frmMain
         Dim rxCMD As String = ""
         Dim stream As System.Net.Sockets.NetworkStream
         Dim rxBuffer As String = ""
-        Dim ip As Integer = 0
+        Dim retries As Integer = 0
         Dim qfull As Integer = 0
         Dim timeOut As Integer = 0
         Dim rxMBRaw As Byte()
@@ -1344,7 +1344,7 @@ Partial Public Class frmMain
 
             client.Connect("127.0.0.1", 8844)
 
-            Do While ip < retry_count And qfull < 10
+            Do While retries < retry_count And qfull < 10
 
                 stream = client.GetStream
 
@@ -1368,14 +1368,14 @@ Partial Public Class frmMain
                     tmpSplit = rxBuffer.Split(",")
                     rxCMD = tmpSplit(0)
                     If rxCMD.Substring(0, 3) = "IPC" Then
-                        ip = ip + 1
+                        retries = retries + 1
                     ElseIf rxCMD.Substring(0, 3) = "RSP" Then
                         If rxCMD.Substring(3, 4) = "0007" Then
                         End If
                         rxData = tmpSplit(1)
                         If cmdType = "ASCII" Then
                             If ascii_Display(rxData) = False Then
-                                ip = ip + 1
+                                retries = retries + 1
                                 Continue Do
                             End If
                         ElseIf cmdType = "MODBUS" Then
@@ -1386,7 +1386,7 @@ Partial Public Class frmMain
                         qfull = qfull + 1
 
                     Else
-                        ip = ip + 1
+                        retries = retries + 1
                     End If
                 End If
             Loop

@@ -35,12 +35,12 @@ Public Class frmUpdate
 
     Private Sub buttonClick(ByVal sender As Label, ByVal e As EventArgs)
 
-        Dim sdr As New HighlightButton
+        Dim btn As New HighlightButton
         ' The label's parent is the button, and buttons are told apart by Name.
-        sdr = CType(sender.Parent, HighlightButton)
-        If sdr.Name = btnDownload.Name Then
+        btn = CType(sender.Parent, HighlightButton)
+        If btn.Name = btnDownload.Name Then
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        ElseIf sdr.Name = btnIgnore.Name Then
+        ElseIf btn.Name = btnIgnore.Name Then
             Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
 
         End If

@@ -110,7 +110,7 @@ Public Class PgRegisterView
     Private Sub btnSendPollingInfo_Click()
 
         Dim wasAutoStart As Boolean
-        Dim xxx As String = ""
+        Dim sCommand As String = ""
         Dim i As Integer = 0
 
         If cbWriteRegs.SelectedIndex < 0 Then
@@ -150,21 +150,21 @@ Public Class PgRegisterView
         ' and success is still shown.
         For i = 0 To cbRegsList.Count - 1
             If cbRegsList(i).Checked = True Then
-                xxx = Hex(frmMain.GetSettingsPage.DX80_SLAVE_ID.Value).PadLeft(2, "0")
+                sCommand = Hex(frmMain.GetSettingsPage.DX80_SLAVE_ID.Value).PadLeft(2, "0")
                 ' The frame is built as hex text: slave ID (2 digits), function "10", start
                 ' address (4), quantity 0001, byte count 02, value (4). For slave 1, Node 1, I/O 9
                 ' and value 100 this gives "011000180001020064", and then the CRC is added.
-                xxx &= "10"
+                sCommand &= "10"
                 ' The start address is SelectedIndex * 16 + 9 + i - 1. For example, Gateway (index
                 ' 0) with I/O 9 (i = 0) gives 8, or "0008". Node 1 (index 1) with I/O 9 gives 24,
                 ' or "0018". Node 2 with I/O 16 (i = 7) gives 47, or "002F".
-                xxx &= Hex(cbWriteRegs.SelectedIndex * 16 + 9 + i - 1).PadLeft(4, "0")
-                xxx &= Hex(1).PadLeft(4, "0")
-                xxx &= Hex(2).PadLeft(2, "0")
+                sCommand &= Hex(cbWriteRegs.SelectedIndex * 16 + 9 + i - 1).PadLeft(4, "0")
+                sCommand &= Hex(1).PadLeft(4, "0")
+                sCommand &= Hex(2).PadLeft(2, "0")
                 ' The NumericUpDown maximum is 65535, so the value always fits the 4 hex digits.
-                xxx &= Hex(WriteRegsList(i).Value).PadLeft(4, "0")
-                xxx = frmMain.appendCRC(xxx)
-                If Not frmMain.txrx(xxx, My.Settings.txrxRetryCount, False, False, "").isValid Then
+                sCommand &= Hex(WriteRegsList(i).Value).PadLeft(4, "0")
+                sCommand = frmMain.appendCRC(sCommand)
+                If Not frmMain.txrx(sCommand, My.Settings.txrxRetryCount, False, False, "").isValid Then
                     frmMain.showError()
                     frmMain.CommsErr("Device: " & cbWriteRegs.Text & " is not responding.", "DX80 UCT ERROR")
                     ' Setting the radio buttons from the saved flag restarts the timer through
@@ -440,9 +440,9 @@ Public Class PgRegisterView
             Dim dgv As DataGridView = dgvGaugeReads
             Dim oTable As New DataTable
             Dim aRowTitles As New List(Of String)
-            Dim jomsg As New Message
-            Dim icol As Integer
-            Dim jrx As libSXI.SXI.Modbus.clsModbusCommand
+            Dim response As New Message
+            Dim iValue As Integer
+            Dim readResponse As libSXI.SXI.Modbus.clsModbusCommand
             If mCDevSets IsNot Nothing AndAlso mCDevSets.IOSettings IsNot Nothing Then
                 Dim aUsed() As Boolean = mCDevSets.IOSettings.GetIOsUsed
                 Dim iMax As Integer = aUsed.GetUpperBound(0)
@@ -467,9 +467,9 @@ Public Class PgRegisterView
 
                         If sett.DeviceEnabled Then
 
-                            Dim titles As List(Of libSXI.SXI.Modbus.IModbusCommand_x03_ReadHoldingRegister) _
+                            Dim readCommands As List(Of libSXI.SXI.Modbus.IModbusCommand_x03_ReadHoldingRegister) _
                                 = sett.GetReadModbusCommands(True)
-                            If titles IsNot Nothing AndAlso titles.Count > 0 Then
+                            If readCommands IsNot Nothing AndAlso readCommands.Count > 0 Then
                                 Dim oRowHex As DataRow = oTable.NewRow
                                 Dim oRowDec As DataRow = oTable.NewRow
                                 Dim oRowCvt As DataRow = oTable.NewRow
@@ -490,31 +490,31 @@ Public Class PgRegisterView
                                     frmMain.showSendingGet()
                                     ' Only the first read command is sent, and its slave ID is
                                     ' replaced with the configured one.
-                                    CType(titles(0), libSXI.SXI.Modbus.clsModbusCommand).ID = Hex(frmMain.GetSettingsPage.DX80_SLAVE_ID.Value).PadLeft(2, "0")
-                                    jomsg = frmMain.txrx(titles(0).GetModbusCommand, My.Settings.txrxRetryCount, False, False, "")
-                                    If jomsg.isValid Then
-                                        HandleMonitoringRX(jomsg.rxMessage)
+                                    CType(readCommands(0), libSXI.SXI.Modbus.clsModbusCommand).ID = Hex(frmMain.GetSettingsPage.DX80_SLAVE_ID.Value).PadLeft(2, "0")
+                                    response = frmMain.txrx(readCommands(0).GetModbusCommand, My.Settings.txrxRetryCount, False, False, "")
+                                    If response.isValid Then
+                                        HandleMonitoringRX(response.rxMessage)
                                         For iIO As Integer = 0 To iMax
                                             ' Columns exist only for I/Os marked used in
                                             ' GetIOsUsed. aColTitles holds Nothing at the other
                                             ' indexes.
                                             If sett.IOEnabled(iIO) Then
-                                                jrx = mCDevSets.ReadResponses.Item(0)
-                                                icol = jrx.Values.Item(iIO)
-                                                oRowDec.Item(aColTitles(iIO)) = icol.ToString
-                                                oRowHex.Item(aColTitles(iIO)) = Hex(icol)
+                                                readResponse = mCDevSets.ReadResponses.Item(0)
+                                                iValue = readResponse.Values.Item(iIO)
+                                                oRowDec.Item(aColTitles(iIO)) = iValue.ToString
+                                                oRowHex.Item(aColTitles(iIO)) = Hex(iValue)
 
                                                 Dim eOut As SXI.DX80.DeviceOutputTypes = sett.IOType(iIO)
-                                                oRowCvt.Item(aColTitles(iIO)) = libSXI.SXI.DX80.clsDeviceMonitorGauge.FormatValueWithUnits(icol, eOut)
+                                                oRowCvt.Item(aColTitles(iIO)) = libSXI.SXI.DX80.clsDeviceMonitorGauge.FormatValueWithUnits(iValue, eOut)
 
-                                                Me.SetGauges(sett.Name, iIO + 1, icol)
+                                                Me.SetGauges(sett.Name, iIO + 1, iValue)
                                             End If
                                         Next
                                     Else
                                         Throw New Exception("No Response")
                                     End If
 
-                                Catch exy As Exception
+                                Catch ex As Exception
                                     bGotData = False
                                 End Try
                             End If
@@ -685,25 +685,25 @@ Public Class PgRegisterView
     Private Sub SetGauges(ByVal sDeviceName As String, ByVal iIO As Integer, ByVal iValue As Integer)
         Try
 
-            Dim xx As Integer = 1
-            Dim g As libSXI.SXI.DX80.clsDeviceMonitorGaugeSettings
+            Dim iGauge As Integer = 1
+            Dim gauge As libSXI.SXI.DX80.clsDeviceMonitorGaugeSettings
             Dim eType As libSXI.SXI.DX80.DeviceOutputTypes
-            For xx = 1 To 3
+            For iGauge = 1 To 3
                 ' Gauge settings 1 to 3 drive pnlGauge1 to pnlGauge3. Each gauge control is found
-                ' by the name "UctMultiGauge" & xx, and a missing one makes the code below throw
+                ' by the name "UctMultiGauge" & iGauge, and a missing one makes the code below throw
                 ' into the Catch.
                 If mCDevSets.GaugeSettings IsNot Nothing AndAlso
-                            mCDevSets.GaugeSettings.Count >= xx Then
-                    g = mCDevSets.GaugeSettings.Item(xx - 1)
+                            mCDevSets.GaugeSettings.Count >= iGauge Then
+                    gauge = mCDevSets.GaugeSettings.Item(iGauge - 1)
                     ' IONumber is 1-based, matching the iIO + 1 passed by RefreshDevMon. Device
                     ' names match case-insensitively.
-                    If g.IONumber = iIO AndAlso
-                                                g.Device.Equals(sDeviceName, StringComparison.OrdinalIgnoreCase) Then
-                        eType = g.Style
+                    If gauge.IONumber = iIO AndAlso
+                                                gauge.Device.Equals(sDeviceName, StringComparison.OrdinalIgnoreCase) Then
+                        eType = gauge.Style
                         Dim fValueBefore As Single = libSXI.SXI.DX80.clsDeviceMonitorGauge.ConvertRegisterValue(eType, iValue)
-                        Dim pnlParent As Panel = pnlGaugesMain.Controls("pnlGauge" & xx.ToString)
-                        Dim eStyle As libSXI.SXI.DX80.clsDeviceMonitorGaugeSettings.GaugeStyles = g.GaugeStyle
-                        Dim UctMulti As libGauges.ctlMultiGauge = pnlParent.Controls("UctMultiGauge" & xx.ToString)
+                        Dim pnlParent As Panel = pnlGaugesMain.Controls("pnlGauge" & iGauge.ToString)
+                        Dim eStyle As libSXI.SXI.DX80.clsDeviceMonitorGaugeSettings.GaugeStyles = gauge.GaugeStyle
+                        Dim UctMulti As libGauges.ctlMultiGauge = pnlParent.Controls("UctMultiGauge" & iGauge.ToString)
                         Dim fValue As Single = fValueBefore
                         ' GetRangeScalar never returns 0 or less. For example, a converted value
                         ' of 2500 with scalar 1000 shows as 2.5 followed by "(x1000)".
@@ -714,8 +714,8 @@ Public Class PgRegisterView
                             Case libSXI.SXI.DX80.clsDeviceMonitorGaugeSettings.GaugeStyles.Digital
                                 UctMulti.GaugeLabelMid1.Text = libSXI.SXI.DX80.clsDeviceMonitorGauge.FormatValueWithUnits(fValue, eType)
                                 If fScalar > 0 AndAlso fScalar <> 1 Then
-                                    Dim aML2 As Label = UctMulti.GaugeLabelMid1
-                                    aML2.Text &= Space(1) & "(x" & fScalar.ToString & ")"
+                                    Dim lblValue As Label = UctMulti.GaugeLabelMid1
+                                    lblValue.Text &= Space(1) & "(x" & fScalar.ToString & ")"
                                 End If
                             Case libSXI.SXI.DX80.clsDeviceMonitorGaugeSettings.GaugeStyles.Boolean
                                 If UctMulti.IsOn(False) Then
@@ -726,8 +726,8 @@ Public Class PgRegisterView
                             Case libSXI.SXI.DX80.clsDeviceMonitorGaugeSettings.GaugeStyles.Analogue, libSXI.SXI.DX80.clsDeviceMonitorGaugeSettings.GaugeStyles.Triple
                                 UctMulti.GaugeLabelMidLeft.Text = libSXI.SXI.DX80.clsDeviceMonitorGauge.FormatValueWithUnits(fValue, eType)
                                 If fScalar > 0 AndAlso fScalar <> 1 Then
-                                    Dim aML2 As Label = UctMulti.GaugeLabelMidLeft
-                                    aML2.Text &= vbCrLf & "(x" & fScalar.ToString & ")"
+                                    Dim lblValue As Label = UctMulti.GaugeLabelMidLeft
+                                    lblValue.Text &= vbCrLf & "(x" & fScalar.ToString & ")"
                                 End If
                         End Select
                     End If
