@@ -190,7 +190,7 @@ Public Class MenuDeviceConfig
             Next
             Call set_sub_menu()
             Call SetAllFont(Me)
-            load_page(0) 'show first page as default
+            load_page(DEVICE_PARAMS_PAGE) 'show first page as default
         Catch ex As Exception
             Call frmMain.CommsErr(ex.Message, "DX80 UCT ERROR")
         End Try

@@ -696,17 +696,17 @@ done_loading_649:
 
         Dim newDoc As New Xml.XmlDocument
         Dim xmlDeclaration As Xml.XmlDeclaration
-        Dim xmlLbm, root As Xml.XmlElement
-        root = Nothing
+        Dim xmlEeproms, xmlAddress As Xml.XmlElement
+        xmlAddress = Nothing
         xmlDeclaration = newDoc.CreateXmlDeclaration("1.0", Nothing, Nothing)
         newDoc.AppendChild(xmlDeclaration)
-        xmlLbm = newDoc.CreateElement("eeproms")
-        newDoc.AppendChild(xmlLbm)
+        xmlEeproms = newDoc.CreateElement("eeproms")
+        newDoc.AppendChild(xmlEeproms)
 
         Dim xmlModelNumber As Xml.XmlElement
         xmlModelNumber = newDoc.CreateElement("model_number")
         xmlModelNumber.InnerText = gModelNumber
-        xmlLbm.AppendChild(xmlModelNumber)
+        xmlEeproms.AppendChild(xmlModelNumber)
 
         Dim xmlDeviceType As Xml.XmlElement
         xmlDeviceType = newDoc.CreateElement("device_type")
@@ -717,77 +717,77 @@ done_loading_649:
         Else
             xmlDeviceType.InnerText = "NODE"
         End If
-        xmlLbm.AppendChild(xmlDeviceType)
+        xmlEeproms.AppendChild(xmlDeviceType)
 
-        Dim result As Xml.XmlElement
-        result = newDoc.CreateElement("eeprom")
+        Dim xmlEeprom64 As Xml.XmlElement
+        xmlEeprom64 = newDoc.CreateElement("eeprom")
         ' The loader reads Attributes(0) to tell the 64 and 649 areas apart, so val must stay the
         ' first and only attribute of each eeprom element.
-        result.Attributes.Append(newDoc.CreateAttribute("val"))
-        result.Attributes("val").Value = "64"
-        xmlLbm.AppendChild(result)
+        xmlEeprom64.Attributes.Append(newDoc.CreateAttribute("val"))
+        xmlEeprom64.Attributes("val").Value = "64"
+        xmlEeproms.AppendChild(xmlEeprom64)
 
         For cnt = 0 To EE_64_list.Count - 1
 
             ' The block's text is its address text followed by its value text, because the loader
             ' sends each block's InnerText unchanged after the 0300 or 0301 prefix. Swapping these
             ' two appends would change every write.
-            Dim EEBlock As Xml.XmlElement
-            EEBlock = newDoc.CreateElement("block")
-            result.AppendChild(EEBlock)
-            root = newDoc.CreateElement("address")
-            root.InnerText = EE_64_list(cnt).HexAddress
-            Dim value As Xml.XmlElement
-            value = newDoc.CreateElement("value")
-            value.InnerText = EE_64_list(cnt).HexValue
+            Dim xmlBlock As Xml.XmlElement
+            xmlBlock = newDoc.CreateElement("block")
+            xmlEeprom64.AppendChild(xmlBlock)
+            xmlAddress = newDoc.CreateElement("address")
+            xmlAddress.InnerText = EE_64_list(cnt).HexAddress
+            Dim xmlValue As Xml.XmlElement
+            xmlValue = newDoc.CreateElement("xmlValue")
+            xmlValue.InnerText = EE_64_list(cnt).HexValue
 
-            EEBlock.AppendChild(root)
-            EEBlock.AppendChild(value)
+            xmlBlock.AppendChild(xmlAddress)
+            xmlBlock.AppendChild(xmlValue)
 
 
         Next
 
         If dev_save_cb.SelectedIndex = 0 Then
-            Dim result1 As Xml.XmlElement
-            result1 = newDoc.CreateElement("eeprom")
-            result1.Attributes.Append(newDoc.CreateAttribute("val"))
-            result1.Attributes("val").Value = "649"
-            xmlLbm.AppendChild(result1)
+            Dim xmlEeprom649 As Xml.XmlElement
+            xmlEeprom649 = newDoc.CreateElement("eeprom")
+            xmlEeprom649.Attributes.Append(newDoc.CreateAttribute("val"))
+            xmlEeprom649.Attributes("val").Value = "649"
+            xmlEeproms.AppendChild(xmlEeprom649)
 
 
             For cnt = 0 To EE_649_list.Count - 1
-                Dim EEBlock As Xml.XmlElement
-                EEBlock = newDoc.CreateElement("block")
-                result1.AppendChild(EEBlock)
-                root = newDoc.CreateElement("address")
-                root.InnerText = EE_649_list(cnt).HexAddress
-                Dim value As Xml.XmlElement
-                value = newDoc.CreateElement("value")
-                value.InnerText = EE_649_list(cnt).HexValue
+                Dim xmlBlock As Xml.XmlElement
+                xmlBlock = newDoc.CreateElement("block")
+                xmlEeprom649.AppendChild(xmlBlock)
+                xmlAddress = newDoc.CreateElement("address")
+                xmlAddress.InnerText = EE_649_list(cnt).HexAddress
+                Dim xmlValue As Xml.XmlElement
+                xmlValue = newDoc.CreateElement("xmlValue")
+                xmlValue.InnerText = EE_649_list(cnt).HexValue
 
-                EEBlock.AppendChild(root)
-                EEBlock.AppendChild(value)
+                xmlBlock.AppendChild(xmlAddress)
+                xmlBlock.AppendChild(xmlValue)
 
             Next
 
-            Dim resultItem As Xml.XmlElement
-            resultItem = newDoc.CreateElement("io_points")
-            xmlLbm.AppendChild(resultItem)
+            Dim xmlIoPoints As Xml.XmlElement
+            xmlIoPoints = newDoc.CreateElement("io_points")
+            xmlEeproms.AppendChild(xmlIoPoints)
             For cnt = 0 To EE_649_linking_list.Count - 1
                 Dim lIoPoint As Xml.XmlElement
                 lIoPoint = newDoc.CreateElement("io_point")
                 lIoPoint.InnerText = EE_649_linking_list(cnt).ModbusFormat
-                resultItem.AppendChild(lIoPoint)
+                xmlIoPoints.AppendChild(lIoPoint)
             Next
 
-            Dim resultItemMP As Xml.XmlElement
-            resultItemMP = newDoc.CreateElement("master_maps")
-            xmlLbm.AppendChild(resultItemMP)
+            Dim xmlMasterMaps As Xml.XmlElement
+            xmlMasterMaps = newDoc.CreateElement("master_maps")
+            xmlEeproms.AppendChild(xmlMasterMaps)
             For cnt = 0 To EE_649_master_map_list.Count - 1
                 Dim lMasterMap As Xml.XmlElement
                 lMasterMap = newDoc.CreateElement("master_map")
                 lMasterMap.InnerText = EE_649_master_map_list(cnt).ModbusFormat
-                resultItemMP.AppendChild(lMasterMap)
+                xmlMasterMaps.AppendChild(lMasterMap)
             Next
 
         End If

@@ -625,7 +625,7 @@ Public Class PgMasterMode
         Try
 
             Dim iVal As Integer = 0
-            Dim eRxpt As frmMsg.CustomMessages = frmMsg.CustomMessages.EnteringMasterMode
+            Dim eMessage As frmMsg.CustomMessages = frmMsg.CustomMessages.EnteringMasterMode
             Dim sMode As String = "Master"
 
             ' In master mode the timeout from nudRemIOMasterTimeout is sent. Slave mode sends 0
@@ -641,12 +641,12 @@ Public Class PgMasterMode
                 End If
 
                 sMode = "Slave"
-                eRxpt = frmMsg.CustomMessages.Reconnect
+                eMessage = frmMsg.CustomMessages.Reconnect
 
             End If
 
             ' Yes or Ok proceeds; any other answer sends nothing.
-            Select Case GetUserInput(eRxpt)
+            Select Case GetUserInput(eMessage)
                 Case MsgBoxResult.Yes, MsgBoxResult.Ok
 
                     Dim bSuccess As Boolean = False

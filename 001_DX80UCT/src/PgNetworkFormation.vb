@@ -126,7 +126,7 @@ Public Class PgNetworkFormation
         Exit Sub
     End Sub
     Public Function add_tree_nodes(ByVal get_sig_q As Boolean) As Boolean
-        Dim dx80device As TreeListViewItem = Nothing
+        Dim node_device As TreeListViewItem = Nothing
         Dim index As Integer = 0
         Dim gateway_device As TreeListViewItem
 
@@ -138,31 +138,31 @@ Public Class PgNetworkFormation
             tlvNetwork.Items.Add(gateway_device)
 
             For index = 1 To NetworkTable.Count - 1
-                dx80device = New TreeListViewItem("DX80 Node " + NetworkTable(index).NodeNumber.ToString, 1)
-                dx80device.Expand()
-                dx80device.SubItems.Add(NetworkTable(index).NodeNumber.ToString)
+                node_device = New TreeListViewItem("DX80 Node " + NetworkTable(index).NodeNumber.ToString, 1)
+                node_device.Expand()
+                node_device.SubItems.Add(NetworkTable(index).NodeNumber.ToString)
 
                 ' A node that has not been surveyed has all four counts at zero. It gets five
                 ' "---" cells so its columns still line up.
                 If NetworkTable(index).GreenCount + NetworkTable(index).YellowCount + NetworkTable(index).RedCount + NetworkTable(index).MissedCount < 1 Then
-                    dx80device.SubItems.Add("---")
-                    dx80device.SubItems.Add("---")
-                    dx80device.SubItems.Add("---")
-                    dx80device.SubItems.Add("---")
-                    dx80device.SubItems.Add("---")
+                    node_device.SubItems.Add("---")
+                    node_device.SubItems.Add("---")
+                    node_device.SubItems.Add("---")
+                    node_device.SubItems.Add("---")
+                    node_device.SubItems.Add("---")
                 Else
                     ' Strength is green+yellow+red shown as a percent, e.g. 60+25+10 gives "95 %".
-                    dx80device.SubItems.Add((NetworkTable(index).GreenCount + NetworkTable(index).YellowCount + NetworkTable(index).RedCount).ToString + " %")
-                    dx80device.SubItems.Add(NetworkTable(index).GreenCount)
-                    dx80device.SubItems(dx80device.SubItems.Count - 1).ForeColor = Color.Green
-                    dx80device.SubItems.Add(NetworkTable(index).YellowCount)
-                    dx80device.SubItems(dx80device.SubItems.Count - 1).ForeColor = Color.Orange
-                    dx80device.SubItems.Add(NetworkTable(index).RedCount)
-                    dx80device.SubItems(dx80device.SubItems.Count - 1).ForeColor = Color.Red
-                    dx80device.SubItems.Add(NetworkTable(index).MissedCount)
+                    node_device.SubItems.Add((NetworkTable(index).GreenCount + NetworkTable(index).YellowCount + NetworkTable(index).RedCount).ToString + " %")
+                    node_device.SubItems.Add(NetworkTable(index).GreenCount)
+                    node_device.SubItems(node_device.SubItems.Count - 1).ForeColor = Color.Green
+                    node_device.SubItems.Add(NetworkTable(index).YellowCount)
+                    node_device.SubItems(node_device.SubItems.Count - 1).ForeColor = Color.Orange
+                    node_device.SubItems.Add(NetworkTable(index).RedCount)
+                    node_device.SubItems(node_device.SubItems.Count - 1).ForeColor = Color.Red
+                    node_device.SubItems.Add(NetworkTable(index).MissedCount)
 
                 End If
-                gateway_device.Items.Add(dx80device)
+                gateway_device.Items.Add(node_device)
             Next
             ' This count includes the gateway placeholder at index 0.
             lblNumDevsInNetwork.Text = NetworkTable.Count.ToString()

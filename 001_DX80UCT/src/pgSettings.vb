@@ -63,7 +63,7 @@ Public Class PgSettings
 
     Private Sub btnDevSetComms_Click()
         Dim txMessage As String = ""
-        Dim refMsg As New warning
+        Dim userInput As New warning
         If Me.cbDevBaudRate.SelectedIndex = -1 Then
             frmMain.CommsErr("You must first select a baud rate.", "DX80 UCT ERROR")
             Exit Sub
@@ -72,8 +72,8 @@ Public Class PgSettings
             frmMain.CommsErr("You must first select a parity." & Environment.NewLine & "(Default is: NONE)", "DX80 UCT ERROR")
             Exit Sub
         End If
-        refMsg.Label1.Text = "Changing device communications may" & Environment.NewLine & "make the device unreachable. Continue?"
-        If refMsg.ShowDialog = Windows.Forms.DialogResult.Cancel Then
+        userInput.Label1.Text = "Changing device communications may" & Environment.NewLine & "make the device unreachable. Continue?"
+        If userInput.ShowDialog = Windows.Forms.DialogResult.Cancel Then
             Exit Sub
         End If
         frmMain.showSendingGet()
@@ -126,9 +126,9 @@ Public Class PgSettings
 
     Private Sub btnSetDevSlaveID_Click()
         Dim txMessage As String = ""
-        Dim refMsg As New warning()
-        refMsg.Label1.Text = "The device's Modbus slave address will be changed." & Environment.NewLine & "Continue?"
-        If refMsg.ShowDialog = Windows.Forms.DialogResult.Cancel Then
+        Dim userInput As New warning()
+        userInput.Label1.Text = "The device's Modbus slave address will be changed." & Environment.NewLine & "Continue?"
+        If userInput.ShowDialog = Windows.Forms.DialogResult.Cancel Then
             Exit Sub
         End If
         frmMain.showSendingGet()
