@@ -38,7 +38,7 @@ Public Class MenuDeviceConfig
 
     Private Sub set_sub_menu()
         Dim x As Integer = 0
-        Dim tlbl As New Label
+        Dim tlbl As Label
         ' Only columns 0 to 5 get labels. The table has seven columns, so GetControlFromPosition
         ' returns Nothing for the last one.
         For x = 0 To 5
@@ -76,7 +76,7 @@ Public Class MenuDeviceConfig
     End Sub
     Private Sub subItemClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim x As Integer = 0
-        Dim tlbl As New Label
+        Dim tlbl As Label
         'Delink any previously clicked items
         For x = 0 To rwMapsMenuTbl.ColumnCount - 1
             tlbl = rwMapsMenuTbl.GetControlFromPosition(x, 0)

@@ -24,7 +24,7 @@ Public Class MenuSystemParameters
 
         'add a blank one for correct spacing later
         'get rid of a blank one from the designer tha corrects the size of table
-        Dim tlbl As New Label
+        Dim tlbl As Label
         ' Columns 0 to 3 get one label each. The designer table has 5 columns, so the last cell
         ' stays empty.
         For i = 0 To 3
@@ -66,7 +66,7 @@ Public Class MenuSystemParameters
     Private Sub subItemClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim i As Integer = 0
-        Dim tlbl As New Label
+        Dim tlbl As Label
 
         For i = 0 To rwMapsMenuTbl.ColumnCount - 1
 

@@ -15,7 +15,7 @@ Public Class PgDeviceHealthConfig
 
 #Region "Reference to form buttons"
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim hButton As New HighlightButton
+        Dim hButton As HighlightButton
 
         hButton = sender.Parent
 

@@ -27,7 +27,7 @@ Public Class PgDeviceInformation
 
     End Sub
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim pb = New HighlightButton()
+        Dim pb As HighlightButton
         ' The click comes from the inner lblText label. Its parent HighlightButton is compared by
         ' Name to choose the action.
         pb = sender.Parent
@@ -78,7 +78,6 @@ Public Class PgDeviceInformation
     End Function
     Private Sub btnDocSend_Click()
         Dim message As String = ""
-        Dim i As Integer = 0
 
         frmMain.showSendingGet()
         ' cbDOC is a drop-down list, so its Text is empty only when no device has been chosen.
@@ -192,7 +191,6 @@ Public Class PgDeviceInformation
     End Sub
     Private Sub btnDocGet_Click()
         Dim message As String = ""
-        Dim i As Integer = 0
         Dim f_msg As New Message
 
         frmMain.showSendingGet()
@@ -271,7 +269,6 @@ Public Class PgDeviceInformation
         Dim message As String = ""
         Dim beg As String = ""
         Dim p As Integer = 0
-        Dim i As Integer = 0
         Dim f_msg As New Message
 
         frmMain.clearDisplay()

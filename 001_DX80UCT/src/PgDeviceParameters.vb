@@ -143,8 +143,7 @@ Public Class PgDeviceParameters
 
 
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim Count As Integer = 0
-        Dim button As New HighlightButton
+        Dim button As HighlightButton
         ' The handler is attached to the button's inner label, so the button is the label's
         ' parent.
         button = sender.Parent

@@ -8,8 +8,7 @@ Public Class PgDeviceRestore
 
     End Sub
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim i As Integer = 0
-        Dim vButton As New HighlightButton
+        Dim vButton As HighlightButton
         vButton = sender.Parent
         sender.BackColor = Color.DimGray
         sender.ForeColor = Color.LightYellow

@@ -23,7 +23,7 @@ Public Class PgHeartbeatConfig
     '----------------- Button Click Event Handlers ------------------------
     '----------------------------------------------------------------------
     Private Sub buttonClick(ByVal sender As System.Windows.Forms.Label, ByVal e As System.EventArgs)
-        Dim btn As New HighlightButton
+        Dim btn As HighlightButton
         btn = sender.Parent
         sender.BackColor = Color.DimGray
         sender.ForeColor = Color.LightYellow

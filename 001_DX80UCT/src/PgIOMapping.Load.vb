@@ -229,9 +229,8 @@ Partial Public Class PgIOMapping
     ''' the HighlightButton itself.
     ''' </summary>
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim i As Integer = 0
 
-        Dim btn As HighlightButton = New HighlightButton
+        Dim btn As HighlightButton
         ' The label's Parent is taken to be the button, and the button is then matched by Name.
         btn = sender.Parent
         sender.BackColor = Color.DimGray

@@ -29,7 +29,7 @@ Public Class PgLoadSave
 
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
 
-        Dim lBtn As New HighlightButton
+        Dim lBtn As HighlightButton
 
         ' The handlers are attached to each button's inner label, so the button is the label's
         ' parent and is matched by Name.
@@ -214,7 +214,6 @@ Public Class PgLoadSave
         Dim localcount As Integer = 0
         Dim retStr As String = ""
         Dim ndNumBuf As String
-        Dim cnt As Integer = 0
 
         Dim model_numberNodeList As Xml.XmlNodeList
         Dim model_numberNode As Xml.XmlNode

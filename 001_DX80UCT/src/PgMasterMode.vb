@@ -113,7 +113,7 @@ Public Class PgMasterMode
     Private Sub buttonClick(sender As Label, e As EventArgs)
 
 
-        Dim sentBy As New HighlightButton
+        Dim sentBy As HighlightButton
         sentBy = sender.Parent
 
         sender.BackColor = Color.DimGray
@@ -440,7 +440,7 @@ Public Class PgMasterMode
 
         Dim Rule As Integer
 
-        Dim CheckOK As New clsRemoteIOEntry.DataTypes
+        Dim CheckOK As clsRemoteIOEntry.DataTypes
 
         Rule = clsModbusCommand.GetBaseAddress(CRemIO.LocalRegister)
 
@@ -1042,7 +1042,7 @@ Public Class PgMasterMode
 
     Private Function GetPadding() As Padding
 
-        Dim iPad As New Padding
+        Dim iPad As Padding
 
         iPad = New Padding(10, 3, 10, 3)
 

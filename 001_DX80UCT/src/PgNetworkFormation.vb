@@ -38,9 +38,8 @@ Public Class PgNetworkFormation
     End Property
 
     Private Sub buttonClick(ByVal sender As System.Windows.Forms.Label, ByVal e As System.EventArgs)
-        Dim index As Integer = 0
 
-        Dim btn As New HighlightButton
+        Dim btn As HighlightButton
         ' The sender's parent must be a HighlightButton, or the cast throws.
         btn = CType(sender.Parent, HighlightButton)
 

@@ -15,7 +15,7 @@ Public Class PgNetworkSize
     End Sub
 
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim button As New HighlightButton
+        Dim button As HighlightButton
 
         button = sender.Parent
 

@@ -19,8 +19,7 @@ Public Class PgPollingConfig
     End Sub
 
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim c As Integer = 0 'counter
-        Dim tempButton As New HighlightButton
+        Dim tempButton As HighlightButton
         tempButton = CType(DirectCast(sender, Label).Parent, HighlightButton)
         sender.BackColor = Color.DimGray
         sender.ForeColor = Color.LightYellow
@@ -204,7 +203,7 @@ Public Class PgPollingConfig
     End Sub
 
     Private Sub custom_polling_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles custom_polling.SelectedIndexChanged
-        Dim tempint As New Integer
+        Dim tempint As Integer
         ' Indexes 0 to 4 are the sub-second items. The warning is skipped while Get is loading
         ' device values (getBoolFlag is False) and while the page is hidden.
         If custom_polling.SelectedIndex < 5 _
@@ -229,7 +228,7 @@ Public Class PgPollingConfig
 
     Private Sub custom_max_bad_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles custom_max_bad.ValueChanged
         'if changed then enable send button and polling info textbox
-        Dim tempint As New Integer
+        Dim tempint As Integer
         btnSendPollingInfo.Enabled = True
         _maxBadVal = (Hex(custom_max_bad.Value)).PadLeft(2, "0"c)
         timeout.Text = (custom_polling.SelectedItem * custom_max_bad.Value)
@@ -246,7 +245,7 @@ Public Class PgPollingConfig
 
     Private Sub custom_re_link_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles custom_re_link.ValueChanged
         'if changed then enable send button and polling info textbox
-        Dim tempint As New Integer
+        Dim tempint As Integer
         btnSendPollingInfo.Enabled = True
         _reLinkVal = (Hex(custom_re_link.Value)).PadLeft(2, "0"c)
         timeout.Text = (custom_polling.SelectedItem * custom_max_bad.Value)

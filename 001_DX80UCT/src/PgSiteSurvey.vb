@@ -57,7 +57,7 @@ Public Class PgSiteSurvey
     End Sub
 
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim btn As New HighlightButton
+        Dim btn As HighlightButton
         ' Clicks arrive from the inner label, so the owning button is found through its parent.
         btn = CType(sender.Parent, HighlightButton)
 

@@ -4,7 +4,7 @@ Imports Microsoft.VisualBasic
 Imports System.Timers
 Imports System.Windows.Forms
 Imports System.Threading
-Imports libsxi
+Imports libSXI
 Imports System.Runtime.InteropServices.Marshal
 Imports System.Runtime.InteropServices
 Imports Microsoft.VisualBasic.FileIO
@@ -181,7 +181,6 @@ Partial Public Class frmMain
     ''' </summary>
     Public Function readDeviceEEPROM(ByVal initCmd As String, Optional ByVal retryCount As Integer = 100) As Message
         Dim msg As New Message
-        Dim num_retries As Integer = 5
         Dim i As Integer = 0
         Dim setting_name As String = ""
         Dim initIDCmd As String = ""
@@ -359,10 +358,8 @@ Partial Public Class frmMain
     ''' character is not sent.
     ''' </summary>
     Public Function transmit(ByVal command As String, ByVal port As System.IO.Ports.SerialPort, Optional ByVal bLogErrors As Boolean = False) As Boolean
-        Dim rxBuffer(2047) As Byte
         Dim rxByte As Byte
         Dim i As Integer
-        Dim nBytes As Integer = 0
         Dim cmdBytes As UInt32()
         Dim CmdByteArray As Byte()
 
@@ -1017,8 +1014,7 @@ Partial Public Class frmMain
     Private Sub buttonClick(ByVal sender As Label, ByVal e As EventArgs)
 
 
-        Dim i As Integer = 0
-        Dim temp_panel As New HighlightButton
+        Dim temp_panel As HighlightButton
         temp_panel = sender.Parent
         sender.BackColor = Color.DimGray
         sender.ForeColor = Color.LightYellow
@@ -1033,7 +1029,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub set_sub_menu()
         Dim i As Integer = 0
-        Dim temp_label As New Label
+        Dim temp_label As Label
         ' Seven rows, one per page. The Tag set below is the controlTbl index that load_page
         ' shows.
         For i = 0 To 6
@@ -1089,7 +1085,7 @@ Partial Public Class frmMain
 
     Private Sub subItemClick(ByVal sender As Label, ByVal e As EventArgs)
         Dim i As Integer = 0
-        Dim temp_label As New Label
+        Dim temp_label As Label
 
         For i = 0 To subMenuTbl.RowCount - 1
             Try
@@ -1336,7 +1332,6 @@ Partial Public Class frmMain
         Dim rxBuffer As String = ""
         Dim retries As Integer = 0
         Dim qfull As Integer = 0
-        Dim timeOut As Integer = 0
         Dim rxMBRaw As Byte()
 
 

@@ -35,7 +35,7 @@ Public Class frmUpdate
 
     Private Sub buttonClick(ByVal sender As Label, ByVal e As EventArgs)
 
-        Dim btn As New HighlightButton
+        Dim btn As HighlightButton
         ' The label's parent is the button, and buttons are told apart by Name.
         btn = CType(sender.Parent, HighlightButton)
         If btn.Name = btnDownload.Name Then

@@ -25,7 +25,7 @@ Public Class PgRegisterView
             MsgBox("Gauge status tab did not initialize properly" & vbCrLf & vbCrLf & ex.Message)
         End Try
 
-        Dim sz As New System.Drawing.Size
+        Dim sz As System.Drawing.Size
         sz = Me.Size
 
         ' The order must match cbRegsList below. Index i pairs a checkbox with its value and also
@@ -75,7 +75,7 @@ Public Class PgRegisterView
     End Sub
 
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim btn As New HighlightButton
+        Dim btn As HighlightButton
         btn = sender.Parent
 
         sender.BackColor = Color.DimGray

@@ -20,8 +20,7 @@ Public Class PgSettings
     ''' This dispatches by button Name and disables the page while the chosen action runs.
     ''' </summary>
     Private Sub buttonClick(ByVal sender As Label, ByVal e As System.EventArgs)
-        Dim cntr As Integer = 0
-        Dim btn As HighlightButton = New HighlightButton
+        Dim btn As HighlightButton
         btn = sender.Parent
         sender.BackColor = Color.DimGray
         sender.ForeColor = Color.LightYellow
