@@ -737,7 +737,7 @@ done_loading_649:
             xmlAddress = newDoc.CreateElement("address")
             xmlAddress.InnerText = EE_64_list(cnt).HexAddress
             Dim xmlValue As Xml.XmlElement
-            xmlValue = newDoc.CreateElement("xmlValue")
+            xmlValue = newDoc.CreateElement("value")
             xmlValue.InnerText = EE_64_list(cnt).HexValue
 
             xmlBlock.AppendChild(xmlAddress)
@@ -761,7 +761,7 @@ done_loading_649:
                 xmlAddress = newDoc.CreateElement("address")
                 xmlAddress.InnerText = EE_649_list(cnt).HexAddress
                 Dim xmlValue As Xml.XmlElement
-                xmlValue = newDoc.CreateElement("xmlValue")
+                xmlValue = newDoc.CreateElement("value")
                 xmlValue.InnerText = EE_649_list(cnt).HexValue
 
                 xmlBlock.AppendChild(xmlAddress)
